@@ -1,0 +1,945 @@
+Imports System.Math
+
+Public Class Form1
+
+    'DECLARAÇÃO DE VARIÁVEIS PÚBLICAS
+    Public Class V
+        ''' <summary>
+        ''' These Shared fields hold every input and result passed between steps, and each run
+        ''' overwrites them. Geometria, Envoltoria, Verif_Seguranca, K_f_MsxMsy and Diagramas must
+        ''' run in that order.
+        ''' </summary>
+        Public Shared base, altura, diametro As Double
+        Public Shared cobrim, Msdx, Msdy, Nsd As Double
+        Public Shared fck, fyk As Double
+        Public Shared aresta_b, aresta_h, teta_sd As Double
+        Public Shared b2, h2, Ab, fcd, fyd, Nrdc, Nrdt As Double
+        Public Shared nbarver, nbarhor, nfibras_tot, nbar_tot, div, ig As Integer
+        Public Shared fib_cx(), fib_cy(), barra_cx(), barra_cy() As Double
+        Public Shared v_xLN_elu(), v_K_elu(), v_Mrdx_elu(), v_Mrdy_elu(), v_alfa_elu(), v_teta_elu() As Double
+        Public Shared MK_alfa(,), MK_teta(,), MK_sepa(,) As Double
+        Public Shared Ay, Ac, As_max, As_min, MaxMrdx, MaxMrdy, Maxalfa, MaxxLN, MaxK, MrdxB, MrdyB As Double
+    End Class
+
+    'FUNÇÃO PARA PLOTAR UM VETOR DE X POSIÇÕES
+    Function PlotarVetor(ByVal Texto, ByVal N, ByVal Vetor)
+        RES.AppendText(vbNewLine & Texto & vbNewLine)
+        For i = 0 To N - 1
+            RES.AppendText(Vetor(i) & "; ")
+        Next
+        Return Nothing
+    End Function
+
+    'FUNÇÃO PARA CALCULO DE VARIÁVEIS GEOMÉTRICAS DA SEÇÃO
+    Function Geometria()
+        'Definições
+        Dim nfibras_x, nfibras_y As Integer
+        Dim dist_y, dist_x As Double
+        Dim i, j, cont As Integer
+
+        'Cálculo de teta_sd que depende da excentricidade da solicitações
+        If V.Msdx = 0 Then 'Caso Msdx=0 o teta=90°
+            V.teta_sd = 90
+        Else 'Caso Msdx não seja 0 calcula o angulo ente Msdy e Msdx
+            ' Abs keeps teta_sd in 0..90 whatever the signs of the moments. Msdx = 0 is handled
+            ' above because the division would not give a usable angle.
+            V.teta_sd = Abs(ATan(V.Msdy / V.Msdx) * 180 / PI)
+        End If
+
+        'Dimensoes da aresta das fibras
+        If V.base > V.altura Then 'Verifica se "a aresta" nas duas direções, base e altura, são aproximadamente iguais
+            ' The longer side gets 25 fibres. The other side's count is rounded so fibres stay
+            ' nearly square. Example: base 20, altura 45 gives aresta_h 1.8 and aresta_b 20/11, so
+            ' 11 x 25 = 275 fibres.
+            V.aresta_b = V.base / 25
+            V.aresta_h = V.altura / Round(V.altura / V.aresta_b, 0)
+        Else
+            V.aresta_h = V.altura / 25
+            V.aresta_b = V.base / Round(V.base / V.aresta_h, 0)
+        End If
+
+        'Calculos para alocar nas fibras para cada ponto
+        nfibras_x = Convert.ToInt16(Round(V.base / V.aresta_b, 0)) 'Número de fibras que passam pelo eixo 'x'
+        nfibras_y = Convert.ToInt16(Round(V.altura / V.aresta_h, 0)) 'Número de fibras que passam pelo eixo 'y'
+        V.nfibras_tot = nfibras_x * nfibras_y 'Número total de fibras de concreto
+
+        'Redimensionar o vetores de alocação para número de fibras e infos. das barras
+        V.nbar_tot = V.nbarver * 2 + V.nbarhor * 2 - 4
+        ' Bars lie only on the perimeter, and corners are counted once. Example: 3 x 3 gives 8
+        ' bars.
+        ReDim V.fib_cx(V.nfibras_tot), V.fib_cy(V.nfibras_tot), V.barra_cx(V.nbar_tot), V.barra_cy(V.nbar_tot)
+
+        'Alocação das fibras de concreto
+        cont = 0
+        For i = 0 To nfibras_y - 1 'Varrer o eixo 'y' das fibras
+            For j = 0 To nfibras_x - 1 'Varrer o eixo 'x' das fibras
+                ' Coordinates start at the lower-left corner of the section, with fibres at their
+                ' centres.
+                V.fib_cx(cont) = (j * V.aresta_b) + (V.aresta_b / 2) 'Posição do centro de massa das fibras no eixo 'x' 
+                V.fib_cy(cont) = (i * V.aresta_h) + (V.aresta_h / 2) 'Posição do centro de massa das fibras no eixo 'y'
+                cont += 1 'contador = contador + 1
+            Next j
+        Next i
+
+        'Calculo dos espaçamentos entre as barras
+        dist_y = (V.altura - 2 * V.cobrim) / (V.nbarver - 1)
+        ' nbarver and nbarhor must be at least 2, or these divisions fail.
+        dist_x = (V.base - 2 * V.cobrim) / (V.nbarhor - 1)
+
+        'Alocação das CordAS das barras de aço 
+        cont = 0 'Conetador sequencial do endereçamento
+        For i = 0 To V.nbarver - 1 'Contador da segunda linha de barras da seção
+            For j = 0 To V.nbarhor - 1 'Contador da primeira linha de barras da seção
+                ' Only the first and last row or column take bars, so cont ends at nbar_tot.
+                If i = 0 Or j = 0 Or i = V.nbarver - 1 Or j = V.nbarhor - 1 Then 'Não endereça as barras do meio
+                    V.barra_cx(cont) = V.cobrim + dist_x * j
+                    V.barra_cy(cont) = V.cobrim + dist_y * i
+                    cont += 1 'Conta posição sequencial de endereçamento
+                End If
+            Next j
+        Next i
+
+        Return Nothing
+    End Function
+
+    'FUNÇÃO QUE FAZ O EQUILIBRIO OU MR PARA UM DADO xLN
+    Function EsfRes(ByVal xLN, ByVal alfa, ByVal K0)
+        'Declaração de variaveis
+        Dim di, dis, ab, dcg, dis2, Kt As Double
+        Dim Kc, Mcx, Mcy, epi_c, Mcxi, Mcyj As Double
+        Dim epis_i, Ks, Smi, Fci, Fcj, tes, Msi As Double
+        Dim Nc, Nrd, Mrdx, Mrdy As Double
+        Dim Nsc, Nst, Mcrx_i, Mcry_j, Mscx, Mscy, Mstx_i, Msty_j, Mstx, Msty As Double
+        Dim i, k As Integer
+        Dim veti(4), Vt() As Double
+
+        'Calculo de variaveis geometricas
+        alfa = alfa * PI / 180 'converter graus para radianos
+        ab = Tan(alfa) 'A e B são igualados: y=A+B*x
+        ' Depth used to scale xLN. It is altura - cobrim at alfa = 0 and base - cobrim at alfa =
+        ' 90. Example: altura 45, cobrim 1.5, alfa 0 gives dcg = 43.5, and xLN 0.5 gives dis =
+        ' 21.75 and di = 23.25.
+        dcg = (V.altura - V.cobrim) * Cos(alfa) + (V.base - V.cobrim) * Sin(alfa) 'Distancia do ponto da LN até o ponto do diajama do aco mais distante da LN
+        dis = xLN * dcg 'Distância da LN até o ponto do aco mais comprimido
+        dis2 = dcg - dis 'Distancia da LN até o canto da seção
+        di = V.altura - (dis / Cos(alfa)) 'Distancia da "origem-pivô A-B" até a LN
+
+        'estabelecer condições de "K0" para os processos iterativos
+        If K0 = -999 Then 'Entrando outro "K0" usa-se a situação 2.53
+            ' With K0 = -999 the ultimate curvature comes from the neutral axis depth. For xLN <=
+            ' 0.259 the farthest steel reaches 0.01 over dis2. Above that, the compressed edge
+            ' reaches 0.0035 over dis. At xLN = 0.259 both give about 0.0135/dcg, so the two
+            ' branches meet.
+            If xLN <= 0.259 Then '2.36
+                Kt = 0.01 / dis2
+            ElseIf xLN > 0.259 Then '2.35
+                Kt = 0.0035 / dis
+            End If
+        Else
+            Kt = K0
+        End If
+
+        'Se k0=0, primeira iteração (união dos trechos 2.36 e 2.35 K=0.01/dis2
+        If Kt = 0 Then
+            ' A zero curvature returns Nsd as the axial force with zero moments and curvature.
+            ' MaxRes then sees fk = 0 and stops at once, and the diagrams get their origin point.
+            ' The returned array has six entries, unlike the four of the normal path.
+            ReDim Vt(5)
+            Vt(0) = V.Nsd 'igualar equilibrio em x
+            Vt(1) = 0
+            Vt(2) = 0
+            Vt(3) = 0
+            Vt(4) = 0
+            Vt(5) = 0
+            Return Vt
+        End If
+
+        'declarar variaveis
+        Mcx = 0
+        Mcy = 0
+        Nrd = 0
+
+        'laço principal para todas fibras de concreto
+        For i = 0 To V.nfibras_tot - 1
+            ' Perpendicular distance from the fibre centre to the neutral line y = di + ab*x. The
+            ' vertical offset times Cos(alfa) gives it, and it is positive on the compressed side.
+            ' Strain is this distance times the curvature Kt.
+            epi_c = (V.fib_cy(i) - (di + ab * V.fib_cx(i))) * Cos(alfa) 'distancia das fibras até LN para os pontos em x (deformação)
+            Fci = V.fib_cy(i) - V.h2 'distância das fibras até o eixo CG da seção(y)
+            Fcj = V.fib_cx(i) - V.b2 'distância das fibras até o eixo CG da seção(x)
+
+            Kc = epi_c * Kt 'deformação principal (alfa constante)
+
+            If epi_c > 0 Then 'para tração é igual a zero
+                ' Parabola-rectangle stress ratio: 1 - (1 - e/0.002)^2 up to a strain of 0.002,
+                ' then constant 1. The fibre force below is 0.85*fcd*tes times the fibre area, in
+                ' kN. tes is set and used only for compressed fibres.
+                If Kc >= 0.002 Then 'deformação unitária critica de compressão
+                    tes = 1
+                Else
+                    tes = 1 - (1 - Kc / 0.002) ^ 2
+                End If
+            End If
+
+            'calculos de momento e deformação para fibras comprimidas (zero na tração)
+            If epi_c > 0 Then
+                'calculo da força na fibra
+                Nc = 0.85 * V.fcd * tes * V.aresta_b * V.aresta_h
+
+                'calcular a força na fibra com seu momento aplicado
+                Mcxi = Nc * Fci
+                ' Moments about y take the negated x offset. Bars use the same sign rule, so the
+                ' signs of Mrdy and MrdyB depend on it.
+                Mcyj = -Nc * Fcj
+
+                'tensão interna
+                Nrd += Nc 'Força 
+                ' Fibre forces are in kN and offsets in cm, so 0.01 turns kN*cm into kN*m.
+                ' Example: 100 kN at 10 cm adds 10 kN*m.
+                Mcx += Mcxi * 0.01 'Momento em x na fibra
+                Mcy += Mcyj * 0.01 'Momento em y na fibra
+            End If
+        Next i
+
+        'zerar as somas das barras
+        Mstx = 0
+        Msty = 0
+        Nst = 0
+        Mscx = 0
+        Mscy = 0
+        Nsc = 0
+
+        'laço principal de todas as barras de aço
+        For k = 0 To V.nbar_tot - 1
+            epis_i = (V.barra_cy(k) - (di + ab * V.barra_cx(k))) * Cos(alfa) 'calcula a deformação nas barras
+            Fci = V.barra_cy(k) - V.h2 'distância das fibras até o eixo CG da seção(y)
+            Fcj = V.barra_cx(k) - V.b2 'distância das fibras até o eixo CG da seção(x)
+
+            Ks = epis_i * Kt 'deformação ks das barras
+            ' 21000 kN/cm2 is the steel elastic modulus, in the same units as fyd. The lines below
+            ' clamp the stress to +-fyd, which makes the steel elastic-perfectly plastic.
+            Smi = 21000 * Ks 'calcula a tensão das barras de aço (Smi)
+            ' A compressed bar sits inside a concrete fibre that was already counted with
+            ' 0.85*fcd. Removing that stress avoids counting the same area twice.
+            If epis_i > 0 And Smi > 0 Then Smi -= 0.85 * V.fcd 'considerando descontado da concreto;arg de seção armada  
+
+            'saturação do pico de deformação
+            If Smi > V.fyd Then Smi = V.fyd
+            If Smi < -V.fyd Then Smi = -V.fyd
+
+            'calcula a força na barra instante i
+            Msi = Smi * V.Ab
+
+            'Calcular a força na bar_i e com seu momento
+            'se o esforço na barra_i é comprimido...
+            If epis_i > 0 Then
+                Nsc += Msi 'sobreposto no concreto comprimido
+                Mcrx_i = Msi * Fci
+                Mcry_j = -Msi * Fcj
+                'Calcula o momento para o eixo rx e ry da compressão
+                Mscx += 0.01 * Mcrx_i
+                Mscy += 0.01 * Mcry_j
+            Else 'se o esforço na barra_i é de tração...
+                Nst += Msi
+                Mstx_i = Msi * Fci 'Momento-x na tração 
+                Msty_j = -Msi * Fcj 'Momeno-y na tração 
+
+                Mstx += 0.01 * Mstx_i 'Soma as n parcelas de momento-x na tração 
+                Msty += 0.01 * Msty_j 'Soma as n parcelas de momento-y na tração 
+            End If
+        Next k
+
+        'Esforços resistentes totais (concreto + barras comprimidas + barras tracionadas)
+        Dim Nrdc As Double
+        Nrdc = Nrd + Nst + Nsc 'Nrd pra compressão
+        Mrdx = Mcx + Mstx + Mscx 'Mrdx total
+        Mrdy = Mcy + Msty + Mscy 'Mrdy total
+
+        'Constituir o vetor para retornar ao programa
+        'esse vetor contem 4 posições e será retornado para o programa principal
+        ReDim Vt(3)
+        Vt(0) = Nrdc 'Nrd=Nrd curva interna + na externa [curva cheia]
+        Vt(1) = Mrdx 'Mrdx para xLN e tetasd
+        Vt(2) = Mrdy 'Mrdy para xLN e tetasd
+        Vt(3) = Kt
+
+        veti = Vt
+        Return veti
+    End Function
+
+    'FUNÇÃO INTERNA PARA ACHAR O PONTO CRITICO DA ENVOLTÓRIA PARA UM ALFA
+    Function MaxRes(ByVal alfa, ByVal K0)
+        ' Finds the xLN at which the axial resistance equals Nsd for a fixed alfa. The step starts
+        ' at 0.25 and, at each sign change of fk, reverses and is divided by two. fk is relative
+        ' to Nsd, so Nsd must not be zero. The loop has no iteration limit.
+        Dim xLN, div_xLN, Mrdx, Mrdy, Nrdc, teta_rd, K, f, fk, div_fk As Double
+        Dim veti(4) As Double
+        Dim vetor(6) As Double
+
+        'estimar o valor inicial
+        xLN = 1 / 2
+        div_xLN = 1 / 4
+        f = 1
+        fk = 10000
+        div_fk = 2
+
+        'caso seja um esforço de tração
+        If V.Nsd < 0 Then
+            ' For tension the search starts moving xLN downward.
+            div_xLN = -1 / 4
+        End If
+
+        'Executar enquanto fk for menor do que 0,0001%
+        Do While Abs(fk) > 0.0001
+            veti = EsfRes(xLN, alfa, K0) 'calcula os esforços resistentes para o xLN atual
+            Nrdc = veti(0)
+            Mrdx = veti(1)
+            Mrdy = veti(2)
+            K = veti(3)
+
+            'Verificar se o y escolhido converge, diverge ou fk precisa ser mais preciso (refinar)
+            'fk opera a "diferença entre Nsd e o calculado"
+            fk = (V.Nsd - Nrdc) / V.Nsd
+
+            'Calcular (o quanto se soma a) xLN aumentado(+) ou diminuido(-) em funçao do valor de fk
+            If fk * f > 0 Then 'Significa que y continua com o msm sinal
+                xLN += div_xLN
+            Else 'Significa que o sinal ou mudou ou eh zero
+                ' Example: from xLN 0.5 with a step of 0.25, a sign change at 0.75 gives a new
+                ' step of -0.125.
+                div_xLN = -div_xLN / div_fk 'Divide a divisao (neste caso duas)
+                f = -f * 1 'Muda o sinal de f
+                xLN += div_xLN 'Acrescenta ao valor anterior de y (menos metade se forem positivos e vice-versa)
+            End If
+
+            'Encontrar o valor de teta_rd
+            If Mrdx = 0 Then
+                teta_rd = 0
+            Else
+                teta_rd = Abs(ATan(Mrdy / Mrdx) * 180 / PI)
+            End If
+
+        Loop
+
+        'O vetor de cada ponto critico com o seu xLN
+        ReDim vetor(5)
+        vetor(0) = Nrdc 'Seleciona os pontos criticos 
+        vetor(1) = Mrdx 'Seleciona os pontos criticos
+        vetor(2) = Mrdy 'Seleciona os pontos criticos
+        vetor(3) = K 'Seleciona os pontos criticos
+        vetor(4) = xLN 'Profundidade da LN
+        vetor(5) = teta_rd
+
+        Return vetor
+
+    End Function
+
+    'SUBROTINA PARA ENVOLTÓRIA (MESMO ALFA) -> TRAÇADO BASE PROBLEMA
+    Function Envoltoria()
+        ' Samples div angles from 0 to 90 inclusive with step 90/(div-1). With div = 90 the step
+        ' is about 1.011 degrees. div must be at least 2. V.Nsd = 0 is replaced by 0.001 for the
+        ' rest of the run, so later steps see 0.001.
+        Dim alfa As Double
+        Dim vetor_resultante(5) As Double
+        Dim i, cont As Integer
+
+        'evitar divisão por 0 (compressão simples)
+        If V.Nsd = 0 Then V.Nsd = 0.001
+
+        'Redimensionar vetores 
+        ReDim V.v_Mrdx_elu(V.div + 1), V.v_Mrdy_elu(V.div + 1), V.v_alfa_elu(V.div + 1), V.v_teta_elu(V.div + 1), V.v_xLN_elu(V.div + 1), V.v_K_elu(V.div + 1)
+
+        cont = 0 'Let o valor inicial de contador sequencial 0
+        RES.AppendText("RESULTADOS DA ENVOLTÓRIA:" & vbNewLine & vbNewLine)
+        'Calcular a magnitude de 'teta_sd' que varia de 0 a V.teta_sd
+        For i = 0 To V.div - 1 'Fazer a divisão do angulo alfa em 90
+            alfa = i * (90 / (V.div - 1)) '90 é sempre constante, alfa muda ao longo das iterações
+
+            'chammar alfa como esfoço inicial
+            vetor_resultante = MaxRes(alfa, -999)
+
+            'Escrever os resultados de momento em cada caso (Mr)
+            RES.AppendText("ang=" & Format(alfa, "00.00"))
+            RES.AppendText("     Mrdx_elu=" & Format(vetor_resultante(1), "00000.00"))
+            RES.AppendText("     Mrdy_elu=" & Format(vetor_resultante(2), "00000.00"))
+            RES.AppendText("     teta_elu=" & Format(vetor_resultante(5), "00.00"))
+            RES.AppendText("     xLN_elu=" & Format(vetor_resultante(4), "0.000000"))
+            RES.AppendText("     K_elu=" & Format(1000 * vetor_resultante(3), "0.000000") & vbNewLine)
+
+            'Construir vetor com o momento gerado (Mx e My) 
+            V.v_Mrdx_elu(cont) = vetor_resultante(1) 'Momento for concreto
+            V.v_Mrdy_elu(cont) = vetor_resultante(2) 'Momento for concreto
+
+            'Construir vetor com o angulo ehnvoltoria e sua profundidade
+            V.v_alfa_elu(cont) = alfa 'angulo alfa que foi escolhido
+            V.v_teta_elu(cont) = vetor_resultante(5) 'angulo teta que foi escolhido
+            V.v_xLN_elu(cont) = vetor_resultante(4) 'LN fo ponto escolhido
+            V.v_K_elu(cont) = vetor_resultante(3) 'backbone
+
+            cont += 1
+        Next i
+
+        Return Nothing
+    End Function
+
+    'FUNÇÃO QUE CALCULA A INTERPOLAÇÃO LINEAR EM UM PONTO DE UM VETOR
+    Function InterpLin(ByVal X, ByVal Y, ByVal Xp, ByVal i)
+        ' Needs i >= 1 and X(i) <> X(i-1). Example: X = {10, 20}, Y = {5, 9}, Xp = 15, i = 1 gives
+        ' 7.
+        InterpLin = ((Y(i) - Y(i - 1)) / (X(i) - X(i - 1))) * (Xp - X(i - 1)) + Y(i - 1)
+    End Function
+
+    'VERIFICAR SE TETA ESTÁ DENTRO DA ENVOLTÓRIA (TESTE)
+    Function Verif_Seguranca()
+        Dim Verif As String
+
+        'verificação quais pontos da envoltória estão em volta ao alfa desejado
+        If V.Msdy = 0 Then
+            V.ig = 0
+        ElseIf V.Msdx = 0 Then
+            V.ig = V.div - 1
+        Else
+            V.ig = 0
+            ' Relies on v_teta_elu rising with the index and on some entry reaching teta_sd. The
+            ' loop has no upper bound.
+            Do Until V.teta_sd <= V.v_teta_elu(V.ig)
+                V.ig += 1
+            Loop
+        End If
+
+        If V.v_teta_elu(V.ig) = V.teta_sd Then
+            V.MaxMrdx = V.v_Mrdx_elu(V.ig)
+            V.MaxMrdy = V.v_Mrdy_elu(V.ig)
+        Else 'interpolação linear dos momentos
+            V.MaxMrdx = InterpLin(V.v_teta_elu, V.v_Mrdx_elu, V.teta_sd, V.ig)
+            V.MaxMrdy = InterpLin(V.v_teta_elu, V.v_Mrdy_elu, V.teta_sd, V.ig)
+        End If
+
+        'Interpolação linear do angulo para o teta escolhido
+        V.Maxalfa = InterpLin(V.v_teta_elu, V.v_alfa_elu, V.teta_sd, V.ig)
+
+        'Interpolação linear para profundidade da linha neutra do ponto mais proximo
+        V.MaxxLN = InterpLin(V.v_teta_elu, V.v_xLN_elu, V.teta_sd, V.ig)
+
+        'Interpolação linear para backbone do ponto mais proximo
+        V.MaxK = InterpLin(V.v_teta_elu, V.v_K_elu, V.teta_sd, V.ig)
+
+        'Verifica se a solicitação está dentro da envoltória
+        Verif = "FORA"
+
+        If V.teta_sd = 0 Then
+
+            If V.Msdx <= V.MaxMrdx Then
+                Verif = "OK"
+            End If
+
+        ElseIf V.teta_sd = 90 Then
+
+            If V.Msdy <= V.MaxMrdy Then
+                Verif = "OK"
+            End If
+
+        Else
+            ' Each component is compared with the envelope point interpolated at the same angle
+            ' teta_sd.
+            If V.Msdx <= V.MaxMrdx And V.Msdy <= V.MaxMrdy Then
+                Verif = "OK"
+            End If
+
+        End If
+
+        Return Verif
+    End Function
+
+    'FUNÇÃO QUE CALCULA O VALOR DE "K" (BACKBOME) TANTO PARA "ALFA" QUANTO PARA "TETA" VARIÁVEL
+    Function K_f_MsxMsy(ByVal N_, ByVal Mx_, ByVal My_)
+        'Declaração de variaveis
+        Dim dfi, fKi, tKi, dtKi, ddtKi, Kx As Double
+        ' Nested searches. The inner one adjusts alfa until the direction of the resistant moment
+        ' matches the applied one. The outer one scales the ultimate curvature by fKi until Mrdx
+        ' matches Msdx, or Mrdy matches Msdy when teta_sd = 90.
+        Dim alfa, dalfa, dalfaint, tKy, dtKalfa, ER, dER, xLN As Double
+        Dim Nsdi, Msdxi, Msdyi, Mrdx, Mrdy, MrdB, MsdB, v1, v2, teta_rd2 As Double
+        Dim Kth, Nrdc, Mrdyi, teta_rdi As Double
+        Dim j, k As Integer
+        Dim vT(5), vetor_resultante(3) As Double
+
+        'INCIALIZAR PARA OS CHUTES INICIAIS CASO SEJA A 2º ITERAÇÃO DE TETA
+        If Mx_ <> 0 And My_ <> 0 And N_ <> 0 Then
+            ' The given values are used only when all three are nonzero. Otherwise the design load
+            ' in V is used, as Button1_Click does by passing zeros.
+            Nsdi = N_
+            Msdxi = Mx_
+            Msdyi = My_
+        Else
+            Nsdi = V.Nsd
+            Msdxi = V.Msdx
+            Msdyi = V.Msdy
+        End If
+
+        'CHUTE INICIAL DO VALOR DE K QUE VARIA DE 'KO A K MÁXIMO'
+        fKi = 0.5
+        dfi = 0.5 'variação
+        tKi = 1
+        dtKi = 100000
+        ddtKi = 2
+
+        'CHUTE INICIAL DO ANGULO QUE VARIA pela funcao 'InterpLin'
+        alfa = 45
+        dalfaint = 2
+        ER = 0.001 'ERRO ADMISSÍVEL PARA VALOR DE DALFA
+        dER = 0.001 'ERRO ADMISSIVEL PARA MOMENTO EM X
+
+        'INICIALIZAR CONTADOR DA ITERAÇÃO PARA VALOR DE K
+        j = 0
+
+        Do While Abs(dtKi) > dER 'ALGORÍTMO RESPONSÁVEL PELA CONVERGENCIA DO VALOR DE K
+
+            'Valor da derivada do esforço de alfa
+            dalfa = 1
+            tKy = 1
+            dtKalfa = 100000000.0
+
+            'Laço iterativo para cada ponto criticicos
+            k = 0
+
+            RES.AppendText("count_k= " & j & vbNewLine)
+
+            Do While Abs(dtKalfa) > ER 'ALGORÍTMO RESPONSÁVEL PELA CONVERGENCIA
+
+                ' At teta_sd 0 or 90 the envelope endpoint is used directly. Setting dtKalfa = 0
+                ' ends the inner loop after one pass.
+                If V.teta_sd = 90 Then
+                    alfa = 90
+                    Kx = V.v_K_elu(V.div - 1)
+                    xLN = V.v_xLN_elu(V.div - 1)
+                    dtKalfa = 0
+                ElseIf V.teta_sd = 0 Then
+                    alfa = 0
+                    Kx = V.v_K_elu(0)
+                    xLN = V.v_xLN_elu(0)
+                    dtKalfa = 0
+                Else
+                    vT = MaxRes(alfa, -999)
+                    Mrdx = vT(1)
+                    Mrdy = vT(2)
+                    Kx = vT(3) 'Const K para aquele Nsd, Msdx, Msdx
+                    xLN = vT(4) 'Para encontrar o xLN
+                    teta_rd2 = vT(5)
+                End If
+
+                vetor_resultante = EsfRes(xLN, alfa, fKi * Kx)
+                V.MrdxB = vetor_resultante(1) 'Refinado pelo erro do Nsd
+                V.MrdyB = vetor_resultante(2) 'Refinado pelo erro do Nsd
+
+                If V.teta_sd <> 0 And V.teta_sd <> 90 Then
+                    'Calcula o valor de Mrd bi axial para a soma das compontes vetoriais X,Y
+                    MrdB = Sqrt(V.MrdyB ^ 2 + V.MrdxB ^ 2)
+                    'Calcula o valor de Msd bi axial para a soma das compontes vetoriais Mdx,Msy
+                    MsdB = Sqrt(Msdyi ^ 2 + Msdxi ^ 2)
+
+                    Try
+                        ' v1 and v2 compare the unit-direction components of the resistant and
+                        ' applied moments. Both must reach the tolerance through their minimum.
+                        v1 = -Msdyi / MsdB + V.MrdyB / MrdB
+                    Catch
+                        v1 = 1000
+                    End Try
+
+                    Try
+                        v2 = Msdxi / MsdB - V.MrdxB / MrdB
+                    Catch
+                        v2 = 1000
+                    End Try
+
+                    dtKalfa = Min(v1, v2)
+
+                    If dtKalfa * tKy > 0 Then
+                        alfa += dalfa
+                    Else
+                        dalfa = -dalfa / dalfaint
+                        tKy = -tKy * 1
+                        alfa += dalfa
+                    End If
+
+                End If
+
+                ' Also true at k = 0, so the divisor doubles to 4 on the first pass. dalfaint and
+                ' ER are not reset between outer iterations, so later passes keep the smaller
+                ' steps.
+                If k Mod 100 = 0 Or alfa > 90 Then
+                    dalfaint = dalfaint * 2
+                End If
+
+                'define erro minimo de alfa para numero de iteração minimas
+                If dalfaint > 1000 Then
+                    ' Once the step divisor passes 1000, the inner tolerance tightens to 1e-12.
+                    ER = 0.000000000001
+                End If
+
+                k += 1
+
+            Loop
+
+            RES.AppendText("count_a= " & k & vbNewLine)
+
+            'Proximo valor de fK
+            If V.teta_sd = 90 Then
+                dtKi = Msdyi - V.MrdyB
+            Else
+                dtKi = Msdxi - V.MrdxB
+            End If
+
+            If tKi * dtKi > 0 Then
+                fKi += dfi
+            Else
+                dfi = -dfi / ddtKi
+                tKi = -tKi * 1
+                fKi += dfi
+            End If
+
+            ' Always true, because ddtKi starts at 2 and is only ever doubled. After j outer
+            ' passes it equals 2^(j+1), so the fKi steps shrink faster each time.
+            If j Mod 100 = 0 Or ddtKi > 1 Then
+                ddtKi = 2 * ddtKi
+            End If
+
+            j += 1
+
+            ' k counts only the current inner loop. Forcing dtKi small ends the outer loop with
+            ' the current fKi and alfa.
+            If j + k > 3000 Then
+                MsgBox("Execedeu 3000 ai =" & Format(alfa, "000.0000") & " fk =" & Format(fKi, "00.00000"))
+                dtKi = 0.0000000001
+            End If
+
+            RES.AppendText("  fKi=" & Format(fKi, "0.000000E+00") & "  div_fKi=" & Format(ddtKi, "0.000000E+00") & "  ai=" &
+                           Format(alfa, "00.00000E+00") & "  div_ai=" & Format(dalfaint, "0.000000E+00") & vbNewLine)
+
+        Loop
+
+        ' Brings alfa back into 0..90 after the search overshoots.
+        If alfa > 90 Then
+            alfa = alfa - 90
+        ElseIf alfa < 0 Then
+            alfa = -alfa
+        End If
+
+        If fKi > 1 Then fKi -= 1 Else If fKi < 0 Then fKi = -fKi
+        Kth = fKi * Kx
+        ' Splits the curvature Kth along alfa. The caller reads veti(1) and veti(2) as Kx and Ky,
+        ' not as moments.
+        Nrdc = Kth * Cos(alfa * PI / 180)
+        Mrdyi = Kth * Sin(alfa * PI / 180)
+        teta_rdi = alfa
+
+        Dim veti(3) As Double
+        veti(0) = Kth '"Kth = " & Kth
+        veti(1) = Nrdc '"Mrdx = " & Nrdc
+        veti(2) = Mrdyi '"Mrdy = " & Mrdyi
+        veti(3) = teta_rdi ' "teta_rd = " & teta_rdi
+
+        Return veti
+
+    End Function
+
+    'FUNÇÃO PARA ESCREVER OS RESULTADOS DOS DIAGRAMAS
+    Function DisplayDiag(ByVal Matriz, ByVal N)
+        With RES
+            For i = 0 To N
+                .AppendText("Kr=" & Format(1000 * Matriz(i, 0), "0.00000000") & "    Mrd=" & Format(Matriz(i, 1), "0000.00") &
+                            "    Kx=" & Format(1000 * Matriz(i, 2), "0.00000000") & "    Mrdx=" & Format(Matriz(i, 3), "0000.00") &
+                            "    Ky=" & Format(1000 * Matriz(i, 4), "0.00000000") & "    Mrdy=" & Format(Matriz(i, 5), "0000.00") & vbNewLine)
+            Next
+        End With
+        Return Nothing
+    End Function
+
+    'FUNÇÃO PARA ACHAR PONTOS DA ENVOLTÓRIA PARA UM MESMO TETA COM M//
+    Function Diagramas()
+        Dim i, j, cont As Integer
+        Dim paralelo As Double
+        Dim Mrdx, Mrdy, KT, K0, MrdT, MrdTx, MrdTy As Double
+        Dim v1(3) As Double
+        Dim v2(3) As Double
+        Dim Mrd_alfa(V.div, 5) As Double
+        Dim MK_teta(V.div, 5) As Double
+        Dim MK_sepa(V.div, 5) As Double
+
+        'VERIFICAÇÃO PARA ALFA CONSTANTE
+        paralelo = 1 / (V.div)
+
+        cont = 0
+        ' Rows run from the full curvature down to zero in steps of 1/div, so row 0 holds the
+        ' largest curvature. The last row has K0 = 0 and takes the zero-curvature return of
+        ' EsfRes.
+        For i = V.div To 0 Step -1
+
+            ' xLN and alfa stay at the ultimate position while only the curvature is scaled.
+            K0 = i * paralelo * V.MaxK
+            v1 = EsfRes(V.MaxxLN, V.Maxalfa, K0)
+
+            Mrd_alfa(cont, 0) = K0
+            Mrd_alfa(cont, 1) = Sqrt(v1(1) ^ 2 + v1(2) ^ 2)
+            Mrd_alfa(cont, 2) = Cos((V.Maxalfa * PI / 180)) * K0
+            Mrd_alfa(cont, 3) = v1(1)
+            Mrd_alfa(cont, 4) = Sin((V.Maxalfa * PI / 180)) * K0
+            Mrd_alfa(cont, 5) = v1(2)
+            cont += 1
+        Next i
+
+        RES.AppendText(vbNewLine & "RESULTADOS PARA UM MESMO ALFA" & vbNewLine & vbNewLine)
+        DisplayDiag(Mrd_alfa, V.div)
+
+        'VERIFICAÇÃO PARA TETA CONSTANTE
+        cont = 0
+        For i = V.div To 0 Step -1
+
+            ' The x part comes from the alfa = 0 envelope point and the y part from the alfa = 90
+            ' point. Each is scaled separately, and the two are joined by Pythagoras.
+            v1 = EsfRes(V.v_xLN_elu(0), V.v_alfa_elu(0), i * paralelo * V.v_K_elu(0))
+            v2 = EsfRes(V.v_xLN_elu(V.div - 1), V.v_alfa_elu(V.div - 1), i * paralelo * V.v_K_elu(V.div - 1))
+
+            MK_teta(cont, 0) = Sqrt((i * paralelo * V.v_K_elu(0)) ^ 2 + (i * paralelo * V.v_K_elu(V.div - 1)) ^ 2)
+            MK_teta(cont, 1) = Sqrt(v1(1) ^ 2 + v2(2) ^ 2)
+            MK_teta(cont, 2) = (i * paralelo * V.v_K_elu(0))
+            MK_teta(cont, 3) = v1(1)
+            MK_teta(cont, 4) = (i * paralelo * V.v_K_elu(V.div - 1))
+            MK_teta(cont, 5) = v2(2)
+
+            cont += 1
+
+        Next i
+
+        RES.AppendText(vbNewLine & "RESULTADOS DE Kx e Ky DESACOPLADOS" & vbNewLine & vbNewLine)
+        DisplayDiag(MK_teta, V.div)
+
+        'VERIFICAÇÃO ALFA E TETA VARIÁVEIS
+        cont = 1
+        ' Row 0 is the origin, and the rows then rise with i, unlike the other two tables.
+        MK_sepa(0, 0) = 0
+        MK_sepa(0, 1) = 0
+        MK_sepa(0, 2) = 0
+        MK_sepa(0, 3) = 0
+        MK_sepa(0, 4) = 0
+        MK_sepa(0, 5) = 0
+
+        For i = 1 To V.div
+            MsgBox(i * paralelo)
+            ' Intermediate rows solve for the curvature at the fraction i/div of the envelope
+            ' moments. The last row takes the envelope point itself.
+            If i <> V.div Then
+                Mrdx = i * paralelo * V.MaxMrdx
+                Mrdy = i * paralelo * V.MaxMrdy
+                v1 = K_f_MsxMsy(V.Nsd, Mrdx, Mrdy)
+
+                KT = v1(0)
+                MrdT = Sqrt(Mrdx ^ 2 + Mrdy ^ 2)
+                MrdTx = v1(1)
+                MrdTy = v1(2)
+            Else
+                Mrdx = V.MaxMrdx
+                Mrdy = V.MaxMrdy
+                KT = V.MaxK
+                MrdT = Sqrt(Mrdx ^ 2 + Mrdy ^ 2)
+                MrdTx = V.MaxK * Cos((V.Maxalfa * PI / 180))
+                MrdTy = V.MaxK * Sin((V.Maxalfa * PI / 180))
+            End If
+
+            MK_sepa(cont, 0) = KT
+            MK_sepa(cont, 1) = MrdT
+            MK_sepa(cont, 2) = MrdTx
+            MK_sepa(cont, 3) = Mrdx
+            MK_sepa(cont, 4) = MrdTy
+            MK_sepa(cont, 5) = Mrdy
+
+            cont += 1
+        Next i
+
+        RES.AppendText(vbNewLine & "RESULTADOS PARA UM MESMO TETA" & vbNewLine & vbNewLine)
+        DisplayDiag(MK_sepa, V.div)
+
+        'Desenhar os gráficos
+        Chart1.Titles(0).Text = "Diagrama M x k para um mesmo 'teta' "
+        Chart2.Titles(0).Text = "Diagrama M x k para um mesmo 'alfa' "
+        Chart3.Titles(0).Text = "Diagrama M x k desacoplado"
+
+        Chart1.ChartAreas(0).AxisX.Minimum = 0
+        Chart1.ChartAreas(0).AxisY.Minimum = 0
+
+        Chart2.ChartAreas(0).AxisX.Minimum = 0
+        Chart2.ChartAreas(0).AxisY.Minimum = 0
+
+        Chart3.ChartAreas(0).AxisX.Minimum = 0
+        Chart3.ChartAreas(0).AxisY.Minimum = 0
+
+        Chart1.ChartAreas(0).AxisX.Interval = 0.04
+        Chart1.ChartAreas(0).AxisY.Interval = 20
+
+        Chart2.ChartAreas(0).AxisX.Interval = 0.04
+        Chart2.ChartAreas(0).AxisY.Interval = 20
+
+        Chart3.ChartAreas(0).AxisX.Interval = 0.04
+        Chart3.ChartAreas(0).AxisY.Interval = 20
+
+        ' All three charts take their limits from MK_teta row 0, its largest curvature and moment.
+        Chart1.ChartAreas(0).AxisX.Maximum = 1000 * MK_teta(0, 0)
+        Chart1.ChartAreas(0).AxisY.Maximum = MK_teta(0, 1)
+
+        Chart2.ChartAreas(0).AxisX.Maximum = 1000 * MK_teta(0, 0)
+        Chart2.ChartAreas(0).AxisY.Maximum = MK_teta(0, 1)
+
+        Chart3.ChartAreas(0).AxisX.Maximum = 1000 * MK_teta(0, 0)
+        Chart3.ChartAreas(0).AxisY.Maximum = MK_teta(0, 1)
+
+        'CHART PARA K M//
+        For j = 0 To 2
+            For i = 0 To V.div
+                If j = 0 Then
+                    ' Points are only appended here. Button2 clears them, so without it a new run
+                    ' adds to the old curves.
+                    Chart1.Series("Mrd_teta").Points.AddXY(1000 * MK_sepa(i, 0), MK_sepa(i, 1))
+                    Chart2.Series("Mrd_alfa").Points.AddXY(1000 * Mrd_alfa(i, 0), Mrd_alfa(i, 1))
+                    Chart3.Series("Mrd_desa").Points.AddXY(1000 * MK_teta(i, 0), MK_teta(i, 1))
+                End If
+                If j = 1 Then
+                    Chart1.Series("Mrdx_teta").Points.AddXY(1000 * MK_sepa(i, 2), MK_sepa(i, 3))
+                    Chart2.Series("Mrdx_alfa").Points.AddXY(1000 * Mrd_alfa(i, 2), Mrd_alfa(i, 3))
+                    Chart3.Series("Mrdx_desa").Points.AddXY(1000 * MK_teta(i, 2), MK_teta(i, 3))
+                End If
+                If j = 2 Then
+                    Chart1.Series("Mrdy_teta").Points.AddXY(1000 * MK_sepa(i, 4), MK_sepa(i, 5))
+                    Chart2.Series("Mrdy_alfa").Points.AddXY(1000 * Mrd_alfa(i, 4), Mrd_alfa(i, 5))
+                    Chart3.Series("Mrdy_desa").Points.AddXY(1000 * MK_teta(i, 4), MK_teta(i, 5))
+                End If
+            Next i
+        Next j
+
+        Return Nothing
+    End Function
+
+    'FUNÇÃO PRINCIPAL, QUE CHAMA AS DEMAIS FUNÇÕES
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        'Declarar Variaveis Locais
+        Dim K, Kx, Ky, alfa As Double
+        Dim Verif As String
+        Dim alfa_tensoes(3) As Double
+
+        'LER DADOS DA GRID    ---------------------------------------------------------------------------------------------------
+        V.base = Convert.ToDecimal(TB_base.Text)        'cm
+        V.altura = Convert.ToDecimal(TB_altura.Text)    'cm
+        V.cobrim = Convert.ToDecimal(TB_cobrimento.Text)   'cm
+        V.nbarver = Convert.ToInt16(CB_barver.Text)
+        V.nbarhor = Convert.ToInt16(CB_barhor.Text)
+        ' Convert.ToDecimal follows the current culture, so the default "1,5" reads as 1.5 only
+        ' where the comma is the decimal mark.
+        V.diametro = 0.1 * Convert.ToDecimal(TB_diametro.Text)  'cm
+        ' 1 MPa = 0.1 kN/cm2. Example: fck 25 gives 2.5, and after 1.4 the fcd is about 1.786.
+        V.fck = 0.1 * Convert.ToDecimal(CB_fck.Text)   'kN/cm2
+        V.fyk = 0.1 * Convert.ToDecimal(TB_fyk.Text)   'kN/cm2
+        V.Nsd = Convert.ToDecimal(TB_Nsd.Text)
+        V.Msdx = Convert.ToDecimal(TB_Msdx.Text)
+        V.Msdy = Convert.ToDecimal(TB_Msdy.Text)
+        V.div = Convert.ToDecimal(TB_div.Text)
+
+        'CALCULAR O restante dos DADOS ---------------------------------------------------------------------------------------------------
+        V.fcd = (V.fck / 1.4) 'kN/cm2
+        V.fyd = (V.fyk / 1.15) 'kN/cm2
+        V.b2 = V.base / 2
+        V.h2 = V.altura / 2
+        ' Example: 16 mm gives 1.6 cm and Ab of about 2.011 cm2.
+        V.Ab = PI / 4 * V.diametro ^ 2 'área de aço
+
+        'Parametros geométricos
+        V.nbar_tot = 2 * V.nbarver + 2 * V.nbarhor - 4 'número de barras
+        V.Ay = V.nbar_tot * V.Ab 'área total de aço da seção
+        V.Ac = V.altura * V.base 'área de concreto
+        V.As_min = Math.Max((0.024 * V.fcd / V.fyd) * V.Ac, 0.0015 * V.Ac) 'Área mínima de aço
+        V.As_max = 0.04 * V.Ac 'Área máxima de aço
+
+        'Definição da capacidade mínima de compressão e tração
+        Dim buscar_erro As Double 'Concreto e armaduras resistiram ao esforço
+        Dim Nc_max As Double 'carga axial máxima de compressão
+        Dim Nt_max As Double 'carga axial máxima de tração
+
+        ' Every check below runs and shows its own message. The calculation starts only if none of
+        ' them failed.
+        buscar_erro = 1
+        ' Verificação de segurança Para Nsd
+        Nc_max = V.Ac * V.fcd + V.Ay * V.fyd 'capacidade axial de compressão máxima resistente da estrutura
+        ' Example with the defaults: Nc_max is about 900*1.786 + 16.08*43.48, roughly 2306 kN.
+        Nt_max = -V.Ay * V.fyd 'capacidade axial de tração máxima resistente da estrutura
+        If V.Nsd > Nc_max Then 'Verifica se excede o Nd de compressão máximo
+            MsgBox("ERRO! Nsd maior do que a capacidade de resistência à compressão da seção." & vbNewLine & "Nrdc = " & Format(Nc_max, "0000.00") & "kN  Nsd=" & Format(V.Nsd, "0000.00") & "kN")
+            buscar_erro = 0
+        End If
+
+        If V.Nsd < Nt_max Then 'Verifica se excede o Nd de tração  máximo
+            MsgBox("ERRO! Nsd maior do que a capacidade de resistência à tração da seção." & vbNewLine & "Nrdc = " & Format(Nt_max, "0000.00") & "kN  Nsd=" & Format(V.Nsd, "0000.00") & "kN")
+            buscar_erro = 0
+        End If
+
+        ' Verificação de segurança para As mínimo e máximo
+        If V.Ay > V.As_max Then 'Taxa de armadura excede a maxima
+            MsgBox("ERRO! Taxa de armadura excede o máximo permitido por norma." & vbNewLine & "As_max = " & Format(V.As_max, "000.000") & "cm2   As=" & Format(V.Ay, "000.000") & "cm2")
+            buscar_erro = 0
+        End If
+
+        If V.Ay < V.As_min Then 'Taxa de armadura excede a minima
+            MsgBox("ERRO! Taxa de armadura inferior ao permitido por norma." & vbNewLine & "As_max = " & Format(V.As_min, "000.000") & "cm2   As=" & Format(V.Ay, "000.000") & "cm2")
+            buscar_erro = 0
+        End If
+
+        'Chamada das demais funções
+        If buscar_erro = 1 Then
+            Geometria()
+            Envoltoria()
+            MsgBox("Fim da Envoltória")
+
+            Verif = Verif_Seguranca()
+            MsgBox("Fim da Verificação de Segurança =" & Verif)
+
+            If Verif = "OK" Then 'DENTRO DA ENVOLTÓRIA
+                MsgBox("000")
+
+                RES.AppendText(vbNewLine & "OK! Ponto dentro da envoltória!" & vbNewLine)
+
+                MsgBox("001")
+                alfa_tensoes = K_f_MsxMsy(0, 0, 0)
+                MsgBox("002")
+
+                K = alfa_tensoes(0)
+                Kx = alfa_tensoes(1)
+                Ky = alfa_tensoes(2)
+                alfa = alfa_tensoes(3)
+
+                RES.AppendText(vbNewLine & "Curvaturas para o ponto de solicitação na envoltória:" & vbNewLine)
+                RES.AppendText("(1000x) K =" & Format(1000 * K, "0.0000000") & vbNewLine & "(1000x) Kx =" & Format(1000 * Kx, "0.0000000") & vbNewLine & "(1000x) Ky =" & _
+                Format(1000 * Ky, "0.0000000") & vbNewLine)
+
+                Diagramas()
+            Else 'FORA DA ENVOLTÓRIA- DAR O AVISO
+                RES.AppendText(vbNewLine & "ERRO! PONTO FORA DA ENVOLTÓRIA!" & vbNewLine)
+            End If
+        End If
+
+        'FIM DO CÓDIGO PARA VERIFICAR SEGURANÇA
+        '-----------------------------------------------------------------------------------------------------------------------------------------------
+
+    End Sub
+
+    'FUNÇÃO QUE LIMPA A JANELA PARA UM NOVO TESTE
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        RES.Clear()
+        Chart1.Series("Mrd_teta").Points.Clear()
+        Chart1.Series("Mrdx_teta").Points.Clear()
+        Chart1.Series("Mrdy_teta").Points.Clear()
+        Chart2.Series("Mrd_alfa").Points.Clear()
+        Chart2.Series("Mrdx_alfa").Points.Clear()
+        Chart2.Series("Mrdy_alfa").Points.Clear()
+        Chart3.Series("Mrd_desa").Points.Clear()
+        Chart3.Series("Mrdx_desa").Points.Clear()
+        Chart3.Series("Mrdy_desa").Points.Clear()
+    End Sub
+
+End Class
