@@ -395,7 +395,7 @@ Public Class Form1
 
         'verificação quais pontos da envoltória estão em volta ao alfa desejado
         If V.Msdy = 0 Then
-            V.ig = 0
+            V.ig = 1
         ElseIf V.Msdx = 0 Then
             V.ig = V.div - 1
         Else
@@ -453,193 +453,181 @@ Public Class Form1
 
     'FUNÇÃO QUE CALCULA O VALOR DE "K" (BACKBOME) TANTO PARA "ALFA" QUANTO PARA "TETA" VARIÁVEL
     Function K_f_MsxMsy(ByVal N_, ByVal Mx_, ByVal My_)
-        'Declaração de variaveis
-        Dim dfi, fKi, tKi, dtKi, ddtKi, Kx As Double
-        ' Nested searches. The inner one adjusts alfa until the direction of the resistant moment
-        ' matches the applied one. The outer one scales the ultimate curvature by fKi until Mrdx
-        ' matches Msdx, or Mrdy matches Msdy when teta_sd = 90.
-        Dim alfa, dalfa, dalfaint, tKy, dtKalfa, ER, dER, xLN As Double
-        Dim Nsdi, Msdxi, Msdyi, Mrdx, Mrdy, MrdB, MsdB, v1, v2, teta_rd2 As Double
-        Dim Kth, Nrdc, Mrdyi, teta_rdi As Double
-        Dim j, k As Integer
-        Dim vT(5), vetor_resultante(3) As Double
 
-        'INCIALIZAR PARA OS CHUTES INICIAIS CASO SEJA A 2º ITERAÇÃO DE TETA
-        If Mx_ <> 0 And My_ <> 0 And N_ <> 0 Then
-            ' The given values are used only when all three are nonzero. Otherwise the design load
-            ' in V is used, as Button1_Click does by passing zeros.
-            Nsdi = N_
-            Msdxi = Mx_
-            Msdyi = My_
+        ' Finds the neutral-line angle and the curvature whose resistant moment points along the
+        ' load and reaches its size. The curvature is a fraction rd_opt of the ultimate curvature
+        ' at that angle. Returns the total curvature, its x and y parts, and the angle in degrees.
+        ' The last resistant moments are left in V.MrdxB and V.MrdyB.
+        Dim ck0B As Double                                          'Curvatura última para o ângulo alfa_de
+        Dim alfa_de As Double                                       'Ângulo da linha neutra [graus]
+        Dim ik As Integer                                           'Contador geral de iterações
+        Dim dalfa As Double                                         'Passo do ângulo
+        Dim drd As Double                                           'Passo do fator de curvatura
+        Dim ERROL As Double                                         'Divisor do passo do ângulo
+        Dim Ebarra As Double                                        'Divisor do passo do fator de curvatura
+        Dim rd_opt As Double                                        'Fator sobre a curvatura última
+        Dim Mrdxopt As Double
+        Dim Mrdyopt As Double
+        Dim Msdx_sol As Double
+        Dim Msdy_sol As Double
+        Dim Nsd_sol As Double
+        Dim ERRO2 As Double                                         'Erro do ângulo
+        Dim dif_tg1 As Double
+        Dim dif_tg2 As Double
+        Dim d_aux_alfa As Double                                    'Auxiliar para mudar o sinal de dalfa
+        Dim drd2 As Double                                          'Erro do momento
+        Dim d_aux_rd As Double                                      'Auxiliar para mudar o sinal de drd
+        Dim ang_elu As Double
+        Dim toler As Double
+        Dim PLAG(5) As Double
+        Dim PARA(3) As Double
+        Dim xLNopt As Double
+
+        ' All-zero arguments select the design load stored in V; Button1 calls it that way. With
+        ' Mx_ zero, My_ is used only when N_ is nonzero.
+        If Mx_ <> 0 Or (My_ <> 0 And N_ <> 0) Then
+            Nsd_sol = N_
+            Msdx_sol = Mx_
+            Msdy_sol = My_
         Else
-            Nsdi = V.Nsd
-            Msdxi = V.Msdx
-            Msdyi = V.Msdy
+            Nsd_sol = V.Nsd
+            Msdx_sol = V.Msdx
+            Msdy_sol = V.Msdy
         End If
 
-        'CHUTE INICIAL DO VALOR DE K QUE VARIA DE 'KO A K MÁXIMO'
-        fKi = 0.5
-        dfi = 0.5 'variação
-        tKi = 1
-        dtKi = 100000
-        ddtKi = 2
+        ' Both searches use the same step scheme as MaxRes. The step is kept while the error keeps
+        ' its sign; otherwise it is reversed and divided by ERROL (angle) or Ebarra (curvature
+        ' factor).
+        rd_opt = 0.5
+        drd = 0.5
+        d_aux_rd = 1
+        drd2 = 100000
+        Ebarra = 2
+        alfa_de = 45
+        ERROL = 2
+        toler = 0.0001
+        ik = 0
 
-        'CHUTE INICIAL DO ANGULO QUE VARIA pela funcao 'InterpLin'
-        alfa = 45
-        dalfaint = 2
-        ER = 0.001 'ERRO ADMISSÍVEL PARA VALOR DE DALFA
-        dER = 0.001 'ERRO ADMISSIVEL PARA MOMENTO EM X
+        While (Abs(drd2) > toler)                               'Laço externo: ajusta a curvatura até o momento igualar a solicitação
 
-        'INICIALIZAR CONTADOR DA ITERAÇÃO PARA VALOR DE K
-        j = 0
+            dalfa = 0.4
+            d_aux_alfa = 1
+            ERRO2 = 100000000.0
 
-        Do While Abs(dtKi) > dER 'ALGORÍTMO RESPONSÁVEL PELA CONVERGENCIA DO VALOR DE K
+            While (Abs(ERRO2) > toler)                          'Laço interno: ajusta o ângulo até a direção dos momentos igualar a da solicitação
 
-            'Valor da derivada do esforço de alfa
-            dalfa = 1
-            tKy = 1
-            dtKalfa = 100000000.0
-
-            'Laço iterativo para cada ponto criticicos
-            k = 0
-
-            RES.AppendText("count_k= " & j & vbNewLine)
-
-            Do While Abs(dtKalfa) > ER 'ALGORÍTMO RESPONSÁVEL PELA CONVERGENCIA
-
-                ' At teta_sd 0 or 90 the envelope endpoint is used directly. Setting dtKalfa = 0
-                ' ends the inner loop after one pass.
+                ' On an axis the direction is fixed, so the ultimate curvature and depth come from
+                ' the envelope ends. ERRO2 = 0 then ends the inner loop after one pass.
                 If V.teta_sd = 90 Then
-                    alfa = 90
-                    Kx = V.v_K_elu(V.div - 1)
-                    xLN = V.v_xLN_elu(V.div - 1)
-                    dtKalfa = 0
-                ElseIf V.teta_sd = 0 Then
-                    alfa = 0
-                    Kx = V.v_K_elu(0)
-                    xLN = V.v_xLN_elu(0)
-                    dtKalfa = 0
+                    alfa_de = 90
+                    ck0B = V.v_K_elu(V.div - 1)
+                    xLNopt = V.v_xLN_elu(V.div - 1)
+                    ERRO2 = 0
                 Else
-                    vT = MaxRes(alfa, -999)
-                    Mrdx = vT(1)
-                    Mrdy = vT(2)
-                    Kx = vT(3) 'Const K para aquele Nsd, Msdx, Msdx
-                    xLN = vT(4) 'Para encontrar o xLN
-                    teta_rd2 = vT(5)
+                    If V.teta_sd = 0 Then
+                        alfa_de = 0
+                        ck0B = V.v_K_elu(0)
+                        xLNopt = V.v_xLN_elu(0)
+                        ERRO2 = 0
+                    Else
+                        PLAG = MaxRes(alfa_de, -999)
+                        Mrdxopt = PLAG(1)
+                        Mrdyopt = PLAG(2)
+                        ck0B = PLAG(3)
+                        xLNopt = PLAG(4)
+                        ang_elu = PLAG(5)
+
+                    End If
                 End If
 
-                vetor_resultante = EsfRes(xLN, alfa, fKi * Kx)
-                V.MrdxB = vetor_resultante(1) 'Refinado pelo erro do Nsd
-                V.MrdyB = vetor_resultante(2) 'Refinado pelo erro do Nsd
+                ' These are the resistant moments at the trial fraction rd_opt of the ultimate
+                ' curvature.
+                PARA = MaxRes(alfa_de, rd_opt * ck0B)
+                V.MrdxB = PARA(1)
+                V.MrdyB = PARA(2)
 
-                If V.teta_sd <> 0 And V.teta_sd <> 90 Then
-                    'Calcula o valor de Mrd bi axial para a soma das compontes vetoriais X,Y
-                    MrdB = Sqrt(V.MrdyB ^ 2 + V.MrdxB ^ 2)
-                    'Calcula o valor de Msd bi axial para a soma das compontes vetoriais Mdx,Msy
-                    MsdB = Sqrt(Msdyi ^ 2 + Msdxi ^ 2)
+                If (V.teta_sd <> 0) And (V.teta_sd <> 90) Then
+                    '-- Diferença entre as direções da solicitação e do momento resistente
+                    dif_tg1 = Msdy_sol / Msdx_sol - V.MrdyB / V.MrdxB
+                    dif_tg2 = -Msdx_sol / Msdy_sol + V.MrdxB / V.MrdyB
 
-                    Try
-                        ' v1 and v2 compare the unit-direction components of the resistant and
-                        ' applied moments. Both must reach the tolerance through their minimum.
-                        v1 = -Msdyi / MsdB + V.MrdyB / MrdB
-                    Catch
-                        v1 = 1000
-                    End Try
-
-                    Try
-                        v2 = Msdxi / MsdB - V.MrdxB / MrdB
-                    Catch
-                        v2 = 1000
-                    End Try
-
-                    dtKalfa = Min(v1, v2)
-
-                    If dtKalfa * tKy > 0 Then
-                        alfa += dalfa
+                    If Abs(dif_tg1) < Abs(dif_tg2) Then
+                        ERRO2 = dif_tg1
                     Else
-                        dalfa = -dalfa / dalfaint
-                        tKy = -tKy * 1
-                        alfa += dalfa
+                        ERRO2 = dif_tg2
+                    End If
+
+                    If ERRO2 * d_aux_alfa > 0 Then
+                        alfa_de += dalfa
+                    Else
+                        dalfa = (-dalfa) / (ERROL)
+                        d_aux_alfa *= -1
+                        alfa_de += dalfa
                     End If
 
                 End If
 
-                ' Also true at k = 0, so the divisor doubles to 4 on the first pass. dalfaint and
-                ' ER are not reset between outer iterations, so later passes keep the smaller
-                ' steps.
-                If k Mod 100 = 0 Or alfa > 90 Then
-                    dalfaint = dalfaint * 2
+                ' ik starts at 0, so the first pass already doubles both divisors to 4. After that
+                ' they double every 400 passes and the steps shrink faster.
+                If (ik Mod 400) = 0 Then
+                    ERROL *= 2
+                    Ebarra *= 2
                 End If
 
-                'define erro minimo de alfa para numero de iteração minimas
-                If dalfaint > 1000 Then
-                    ' Once the step divisor passes 1000, the inner tolerance tightens to 1e-12.
-                    ER = 0.000000000001
+                ' Once alfa_de passes 90, both divisors fall back to 2, giving larger steps again.
+                If alfa_de > 90 Then
+                    ERROL = 2
+                    Ebarra = 2
                 End If
 
-                k += 1
+                ' Setting ERRO2 to exactly the tolerance ends the loop, because the test is
+                ' strictly greater than. The same device ends the outer loop below.
+                If Abs(dalfa) < 0.0001 Then ERRO2 = 0.0001
+                ik = ik + 1
+            End While
 
-            Loop
-
-            RES.AppendText("count_a= " & k & vbNewLine)
-
-            'Proximo valor de fK
+            '--- Condição para obter o momento nominal da linha neutra
             If V.teta_sd = 90 Then
-                dtKi = Msdyi - V.MrdyB
+                ' On the y axis the y moment is matched; elsewhere the x moment is matched, with
+                ' the direction already fixed by the inner loop.
+                drd2 = Msdy_sol - V.MrdyB
             Else
-                dtKi = Msdxi - V.MrdxB
+                drd2 = Msdx_sol - V.MrdxB
             End If
 
-            If tKi * dtKi > 0 Then
-                fKi += dfi
+            If d_aux_rd * drd2 > 0 Then
+                rd_opt += drd
             Else
-                dfi = -dfi / ddtKi
-                tKi = -tKi * 1
-                fKi += dfi
+                drd = (-drd) / Ebarra
+                d_aux_rd *= -1
+                rd_opt += drd
             End If
 
-            ' Always true, because ddtKi starts at 2 and is only ever doubled. After j outer
-            ' passes it equals 2^(j+1), so the fKi steps shrink faster each time.
-            If j Mod 100 = 0 Or ddtKi > 1 Then
-                ddtKi = 2 * ddtKi
-            End If
+            If Abs(drd) < 0.0001 Then drd2 = 0.0001
 
-            j += 1
+            ' ik counts inner passes across all outer passes, so this limits the whole search to
+            ' about 1500 angle trials.
+            If ik > 1500 Then drd2 = 0.0001
 
-            ' k counts only the current inner loop. Forcing dtKi small ends the outer loop with
-            ' the current fKi and alfa.
-            If j + k > 3000 Then
-                MsgBox("Execedeu 3000 ai =" & Format(alfa, "000.0000") & " fk =" & Format(fKi, "00.00000"))
-                dtKi = 0.0000000001
-            End If
+        End While
 
-            RES.AppendText("  fKi=" & Format(fKi, "0.000000E+00") & "  div_fKi=" & Format(ddtKi, "0.000000E+00") & "  ai=" &
-                           Format(alfa, "00.00000E+00") & "  div_ai=" & Format(dalfaint, "0.000000E+00") & vbNewLine)
+        'Parcelas do momento resistente para fins de inserção na Matriz [K][Mrd] 
+        Dim Kr As Double
+        Dim Mrdopt_x As Double      'Curvatura ÓTIMA projetada em x
+        Dim Mrdopt_y As Double      'Curvatura ÓTIMA projetada em y
 
-        Loop
+        ' The two products below are the components of Kr along the angle alfa_de.
+        Kr = rd_opt * ck0B
+        Mrdopt_x = Kr * Cos(alfa_de * PI / 180)
+        Mrdopt_y = Kr * Sin(alfa_de * PI / 180)
 
-        ' Brings alfa back into 0..90 after the search overshoots.
-        If alfa > 90 Then
-            alfa = alfa - 90
-        ElseIf alfa < 0 Then
-            alfa = -alfa
-        End If
+        Dim reskx(3) As Double
+        reskx(0) = Kr
+        reskx(1) = Mrdopt_x
+        reskx(2) = Mrdopt_y
+        reskx(3) = alfa_de
 
-        If fKi > 1 Then fKi -= 1 Else If fKi < 0 Then fKi = -fKi
-        Kth = fKi * Kx
-        ' Splits the curvature Kth along alfa. The caller reads veti(1) and veti(2) as Kx and Ky,
-        ' not as moments.
-        Nrdc = Kth * Cos(alfa * PI / 180)
-        Mrdyi = Kth * Sin(alfa * PI / 180)
-        teta_rdi = alfa
-
-        Dim veti(3) As Double
-        veti(0) = Kth '"Kth = " & Kth
-        veti(1) = Nrdc '"Mrdx = " & Nrdc
-        veti(2) = Mrdyi '"Mrdy = " & Mrdyi
-        veti(3) = teta_rdi ' "teta_rd = " & teta_rdi
-
-        Return veti
+        Return reskx
 
     End Function
 
