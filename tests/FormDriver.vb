@@ -1,0 +1,55 @@
+' Test helper shared by both parts' tests: it makes a Form1 as the program does and shows it on a
+' UI thread of its own, and answers every message box and file dialog that a user's action opens,
+' from a timer on that thread, keeping the texts of the message boxes.
+Public NotInheritable Class FormDriver
+
+    Private Sub New()
+    End Sub
+
+    Public Shared Sub Run(Of TForm As {Form, New})(body As Action(Of TForm))
+        Dim failure As Exception = Nothing
+        Dim ui As New Threading.Thread(
+            Sub()
+                Try
+                    Using form As New TForm()
+                        form.Show()
+                        Application.DoEvents()
+                        body(form)
+                    End Using
+                Catch ex As Exception
+                    failure = ex
+                End Try
+            End Sub)
+        ui.SetApartmentState(Threading.ApartmentState.STA)
+        ui.Start()
+        ui.Join()
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    ''' <summary>Runs the action while each dialog it opens is answered with its accept button
+    ''' (OK, Open); returns the texts of the message boxes in the order they were shown. A file
+    ''' dialog is answered once it has had time to list its folder, as a user would wait.</summary>
+    Public Shared Function Answering(action As Action) As List(Of String)
+        Dim messages As New List(Of String)
+        Dim seen As New Dictionary(Of Form, Date)
+        Dim owners As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Using timer As New Timer With {.Interval = 20}
+            AddHandler timer.Tick,
+                Sub()
+                    For Each open As Form In New ArrayList(Application.OpenForms)
+                        If owners.Contains(open) OrElse Not open.Visible Then Continue For
+                        If Not seen.ContainsKey(open) Then seen(open) = Date.Now
+                        Dim text = open.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                        If text Is Nothing AndAlso Date.Now < seen(open).AddSeconds(0.5) Then Continue For
+                        owners.Add(open)
+                        If text IsNot Nothing Then messages.Add(CStr(text.GetValue(open)))
+                        If open.AcceptButton IsNot Nothing Then open.AcceptButton.PerformClick() Else open.Close()
+                    Next
+                End Sub
+            timer.Start()
+            action()
+        End Using
+        Return messages
+    End Function
+
+End Class
