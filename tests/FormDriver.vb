@@ -6,16 +6,12 @@ Public NotInheritable Class FormDriver
     Private Sub New()
     End Sub
 
-    Public Shared Sub Run(Of TForm As {Form, New})(body As Action(Of TForm))
+    Private Shared Sub OnUiThread(body As Action)
         Dim failure As Exception = Nothing
         Dim ui As New Threading.Thread(
             Sub()
                 Try
-                    Using form As New TForm()
-                        form.Show()
-                        Application.DoEvents()
-                        body(form)
-                    End Using
+                    body()
                 Catch ex As Exception
                     failure = ex
                 End Try
@@ -23,6 +19,43 @@ Public NotInheritable Class FormDriver
         ui.SetApartmentState(Threading.ApartmentState.STA)
         ui.Start()
         ui.Join()
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    Public Shared Sub Run(Of TForm As {Form, New})(body As Action(Of TForm))
+        OnUiThread(
+            Sub()
+                Using form As New TForm()
+                    form.Show()
+                    Application.DoEvents()
+                    body(form)
+                End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>Starts the program by its own entry point and runs the body with the window that
+    ''' it opens; closing the window then ends the program.</summary>
+    Public Shared Sub Start(program As Assembly, body As Action(Of Form))
+        Dim failure As Exception = Nothing
+        OnUiThread(
+            Sub()
+                Using timer As New Timer With {.Interval = 50}
+                    AddHandler timer.Tick,
+                        Sub()
+                            Dim window = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(open) open.Visible)
+                            If window Is Nothing Then Return
+                            timer.Stop()
+                            Try
+                                body(window)
+                            Catch ex As Exception
+                                failure = ex
+                            End Try
+                            window.Close()
+                        End Sub
+                    timer.Start()
+                    program.EntryPoint.Invoke(Nothing, Nothing)
+                End Using
+            End Sub)
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 

@@ -18,6 +18,17 @@ Public Class Form1Tests
     End Function
 
     <Fact>
+    Public Sub The_program_opens_its_window_with_every_tab_and_chart()
+        FormDriver.Start(GetType(Form1).Assembly,
+            Sub(window)
+                Dim form = Assert.IsType(Of Form1)(window)
+                Assert.Equal({"Textos", "Teta", "Alfa", "Desacoplados"}, form.TabControl1.TabPages.Cast(Of TabPage)().Select(Function(page) page.Text))
+                Assert.Equal({"Mrd_teta", "Mrd_alfa", "Mrd_desa"}, {form.Chart1, form.Chart2, form.Chart3}.Select(Function(chart) chart.Series(0).Name))
+                Assert.Equal("", form.RES.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Calcular_inside_the_envelope_writes_the_verdict_curvatures_tables_and_charts()
         FormDriver.Run(Of Form1)(
             Sub(form)

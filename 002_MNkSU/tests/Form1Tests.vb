@@ -38,6 +38,19 @@ Public Class Form1Tests
     End Function
 
     <Fact>
+    Public Sub The_program_opens_its_window_with_every_tab_and_chart()
+        FormDriver.Start(GetType(Form1).Assembly,
+            Sub(window)
+                Dim form = Assert.IsType(Of Form1)(window)
+                Assert.Equal({"Textos", "Envoltória", "M-N-1/r Teta", "M-N-1/r Alfa", "M-N-1/r Desacoplados", "Comparativo Teta-Alfa", "α – θ"},
+                             form.TabControl1.TabPages.Cast(Of TabPage)().Select(Function(page) page.Text))
+                Assert.Equal({"Series1", "Mrd_teta", "Mrd_alfa", "Mrd_desa", "Mrd_alfa", "Alfa_Teta"},
+                             {form.Chart5, form.Chart1, form.Chart2, form.Chart3, form.Chart4, form.Chart6}.Select(Function(chart) chart.Series(0).Name))
+                Assert.Equal("", form.TB_base.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Calcular_with_an_empty_base_loads_the_data_file_into_the_fields_and_calculates_nothing()
         FormDriver.Run(Of Form1)(
             Sub(form)
