@@ -65,16 +65,18 @@ Public NotInheritable Class FormDriver
     Public Shared Function Answering(action As Action) As List(Of String)
         Dim messages As New List(Of String)
         Dim seen As New Dictionary(Of Form, Date)
-        Dim owners As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        ' The windows open before the action, and the dialogs already answered, are left alone.
+        Dim handled As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
         Using timer As New Timer With {.Interval = 20}
             AddHandler timer.Tick,
                 Sub()
                     For Each open As Form In New ArrayList(Application.OpenForms)
-                        If owners.Contains(open) OrElse Not open.Visible Then Continue For
+                        If handled.Contains(open) OrElse Not open.Visible Then Continue For
                         If Not seen.ContainsKey(open) Then seen(open) = Date.Now
+                        ' Mono's message box keeps its message in this field; a file dialog has none.
                         Dim text = open.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                         If text Is Nothing AndAlso Date.Now < seen(open).AddSeconds(0.5) Then Continue For
-                        owners.Add(open)
+                        handled.Add(open)
                         If text IsNot Nothing Then messages.Add(CStr(text.GetValue(open)))
                         If open.AcceptButton IsNot Nothing Then open.AcceptButton.PerformClick() Else open.Close()
                     Next
