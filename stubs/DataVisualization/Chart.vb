@@ -83,6 +83,19 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     Public Class DataPointCollection
         Inherits Collection(Of DataPoint)
 
+        ' The chart to repaint when the points change; Chart.EndInit sets it.
+        Friend Owner As Control
+
+        Protected Overrides Sub InsertItem(index As Integer, item As DataPoint)
+            MyBase.InsertItem(index, item)
+            Owner?.Invalidate()
+        End Sub
+
+        Protected Overrides Sub ClearItems()
+            MyBase.ClearItems()
+            Owner?.Invalidate()
+        End Sub
+
         Public Function AddXY(xValue As Double, yValue As Double) As Integer
             Add(New DataPoint With {.XValue = xValue, .YValues = {yValue}})
             Return Count - 1
@@ -129,6 +142,9 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            For Each s In Series
+                s.Points.Owner = Me
+            Next
             Invalidate()
         End Sub
 
