@@ -17,8 +17,10 @@ Public NotInheritable Class FormDriver
                 End Try
             End Sub)
         ui.SetApartmentState(Threading.ApartmentState.STA)
+        ui.IsBackground = True
         ui.Start()
-        ui.Join()
+        ' A calculation that never ends fails the test instead of holding the run.
+        If Not ui.Join(TimeSpan.FromMinutes(1)) Then Throw New TimeoutException("The window did not finish within a minute.")
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 

@@ -429,20 +429,20 @@ Public Class Form1
 
         If V.teta_sd = 0 Then
 
-            If V.Msdx <= V.MaxMrdx Then
+            If Abs(V.Msdx) <= V.MaxMrdx Then
                 Verif = "OK"
             End If
 
         ElseIf V.teta_sd = 90 Then
 
-            If V.Msdy <= V.MaxMrdy Then
+            If Abs(V.Msdy) <= V.MaxMrdy Then
                 Verif = "OK"
             End If
 
         Else
-            ' Each component is compared with the envelope point interpolated at the same angle
-            ' teta_sd.
-            If V.Msdx <= V.MaxMrdx And V.Msdy <= V.MaxMrdy Then
+            ' The size of each component is compared with the envelope point interpolated at the
+            ' same angle teta_sd; the section is symmetric, so the signs do not count.
+            If Abs(V.Msdx) <= V.MaxMrdx And Abs(V.Msdy) <= V.MaxMrdy Then
                 Verif = "OK"
             End If
 
@@ -484,15 +484,15 @@ Public Class Form1
         Dim xLNopt As Double
 
         ' All-zero arguments select the design load stored in V; Button1 calls it that way. With
-        ' Mx_ zero, My_ is used only when N_ is nonzero.
+        ' Mx_ zero, My_ is used only when N_ is nonzero. The moments are taken by size, as teta_sd is.
         If Mx_ <> 0 Or (My_ <> 0 And N_ <> 0) Then
             Nsd_sol = N_
-            Msdx_sol = Mx_
-            Msdy_sol = My_
+            Msdx_sol = Abs(Mx_)
+            Msdy_sol = Abs(My_)
         Else
             Nsd_sol = V.Nsd
-            Msdx_sol = V.Msdx
-            Msdy_sol = V.Msdy
+            Msdx_sol = Abs(V.Msdx)
+            Msdy_sol = Abs(V.Msdy)
         End If
 
         ' Both searches use the same step scheme as MaxRes. The step is kept while the error keeps
@@ -854,8 +854,9 @@ Public Class Form1
         ' them failed.
         buscar_erro = 1
         ' Verificação de segurança Para Nsd
-        Nc_max = V.Ac * V.fcd + V.Ay * V.fyd 'capacidade axial de compressão máxima resistente da estrutura
-        ' Example with the defaults: Nc_max is about 900*1.786 + 16.08*43.48, roughly 2306 kN.
+        Nc_max = V.Ac * 0.85 * V.fcd + V.Ay * V.fyd 'capacidade axial de compressão máxima resistente da estrutura
+        ' EsfRes takes the concrete at 0.85*fcd. Example with the defaults: Nc_max is about
+        ' 900*0.85*1.786 + 16.08*43.48, roughly 2065 kN.
         Nt_max = -V.Ay * V.fyd 'capacidade axial de tração máxima resistente da estrutura
         If V.Nsd > Nc_max Then 'Verifica se excede o Nd de compressão máximo
             MsgBox("ERRO! Nsd maior do que a capacidade de resistência à compressão da seção." & vbNewLine & "Nrdc = " & Format(Nc_max, "0000.00") & "kN  Nsd=" & Format(V.Nsd, "0000.00") & "kN")

@@ -51,11 +51,13 @@ Public Class Form1Tests
             End Sub)
     End Sub
 
-    <Fact>
-    Public Sub Calcular_outside_the_envelope_says_so_and_draws_no_diagram()
+    <Theory>
+    <InlineData("1", "200")>
+    <InlineData("-200", "-200")>
+    Public Sub Calcular_outside_the_envelope_says_so_and_draws_no_diagram(msdx As String, msdy As String)
         FormDriver.Run(Of Form1)(
             Sub(form)
-                Dim messages = Calcular(form, "TB_Msdy", "200")
+                Dim messages = Calcular(form, "TB_Msdx", msdx, "TB_Msdy", msdy)
 
                 Assert.Equal({"Fim da Envoltória", "Fim da Verificação de Segurança =FORA"}, messages)
                 Assert.Contains("ERRO! PONTO FORA DA ENVOLTÓRIA!", form.RES.Text)
@@ -66,6 +68,7 @@ Public Class Form1Tests
 
     <Theory>
     <InlineData("TB_Nsd", "5000", "ERRO! Nsd maior do que a capacidade de resistência à compressão da seção.")>
+    <InlineData("TB_Nsd", "2200", "ERRO! Nsd maior do que a capacidade de resistência à compressão da seção.")>
     <InlineData("TB_Nsd", "-1000", "ERRO! Nsd maior do que a capacidade de resistência à tração da seção.")>
     <InlineData("TB_diametro", "25", "ERRO! Taxa de armadura excede o máximo permitido por norma.")>
     <InlineData("TB_diametro", "4", "ERRO! Taxa de armadura inferior ao permitido por norma.")>
@@ -90,6 +93,23 @@ Public Class Form1Tests
                 Assert.Equal("", form.RES.Text)
                 Assert.All(AllSeries(form), Sub(series) Assert.Empty(series.Points))
             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Negative_moments_get_the_verdict_and_curvatures_of_the_same_load_with_positive_moments()
+        Dim results As New List(Of String)
+        For Each load In {({"35", "10"}), ({"-35", "10"}), ({"35", "-10"})}
+            FormDriver.Run(Of Form1)(
+                Sub(form)
+                    Calcular(form, "TB_Msdx", load(0), "TB_Msdy", load(1))
+                    Dim text = form.RES.Text
+                    Assert.Contains("OK! Ponto dentro da envoltória!", text)
+                    results.Add(text.Substring(text.IndexOf("(1000x) K =")).Split({Tables(0)}, StringSplitOptions.None)(0))
+                End Sub)
+        Next
+
+        Assert.Equal(results(0), results(1))
+        Assert.Equal(results(0), results(2))
     End Sub
 
     <Theory>

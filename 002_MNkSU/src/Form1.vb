@@ -578,17 +578,17 @@ Public Class Form1
         '-- se Solicitação < Mrdmax em x e Mrdmax em y é a seção segura, caso contrário insegura
         VS = "FORA"
         If V.teta_sd = 0 Then                                       '<<-------- Analisando o eixo do x
-            If V.Msdx <= V.MaxMrdx Then
+            If Abs(V.Msdx) <= V.MaxMrdx Then
                 VS = "OK"                                           ' OK: Ponto Interno
             End If
         ElseIf V.teta_sd = 90 Then                                  '<<-------- Analisando o eixo do y
-            If V.Msdy <= V.MaxMrdy Then
+            If Abs(V.Msdy) <= V.MaxMrdy Then
                 VS = "OK"                                           ' OK: Ponto Interno
             End If
         Else
-            ' Both components must be within capacity here; on the axes only the nonzero one is
-            ' checked.
-            If V.Msdx <= V.MaxMrdx And V.Msdy <= V.MaxMrdy Then     '<<-------- Analisando um ângulo qualquer
+            ' Both components must be within capacity here, by size, as the section is symmetric; on
+            ' the axes only the nonzero one is checked.
+            If Abs(V.Msdx) <= V.MaxMrdx And Abs(V.Msdy) <= V.MaxMrdy Then     '<<-------- Analisando um ângulo qualquer
                 VS = "OK"                                           ' OK: Ponto Interno
             End If
         End If
@@ -630,15 +630,15 @@ Public Class Form1
         Dim xLNopt As Double
 
         ' All-zero arguments select the design load stored in V; Button1 calls it that way. With
-        ' Mx_ zero, My_ is used only when N_ is nonzero.
+        ' Mx_ zero, My_ is used only when N_ is nonzero. The moments are taken by size, as teta_sd is.
         If Mx_ <> 0 Or (My_ <> 0 And N_ <> 0) Then
             Nsd_sol = N_
-            Msdx_sol = Mx_
-            Msdy_sol = My_
+            Msdx_sol = Abs(Mx_)
+            Msdy_sol = Abs(My_)
         Else
             Nsd_sol = V.Nsd
-            Msdx_sol = V.Msdx
-            Msdy_sol = V.Msdy
+            Msdx_sol = Abs(V.Msdx)
+            Msdy_sol = Abs(V.Msdy)
         End If
 
         ' Both searches use the same step scheme as MaxRes. The step is kept while the error keeps
@@ -832,6 +832,9 @@ Public Class Form1
         Dim Kx As Double
         Dim Ky As Double
         Dim Ka As Double
+
+        ' A reference file loaded with F5 gives the rows, so its row count sets divk.
+        If V.cont_KM >= 0 Then V.divk = V.KM.GetLength(1) - 1
 
         ReDim MK_alfa(V.divk, 5)                                '---> Criando matriz das curvaturas e esforços
         ReDim MK_teta(V.divk, 5)                                '---> Criando matriz das curvaturas e esforços
@@ -1333,10 +1336,11 @@ Public Class Form1
             Dim F3 As Double
 
             F1 = 1
-            ' F2 is the full-section compression capacity and F3 the steel-only tension capacity,
-            ' which is negative. F1 drops to 0 on any failed check, so every message still shows
-            ' and the calculation is skipped.
-            F2 = V.Ac * V.fcd + V.Ay * V.fyd
+            ' F2 is the full-section compression capacity, with the concrete at gama_f3·fcd as EsfRes
+            ' takes it but at most fcd, and F3 the steel-only tension capacity, which is negative.
+            ' F1 drops to 0 on any failed check, so every message still shows and the calculation
+            ' is skipped.
+            F2 = V.Ac * Min(V.gama_f3, 1) * V.fcd + V.Ay * V.fyd
             F3 = -V.Ay * V.fyd
 
             '-- Verificação para evitar momentos nulos
@@ -1460,6 +1464,7 @@ Public Class Form1
             TB_Msdy.Text = sr.ReadLine()
             TB_div.Text = sr.ReadLine()
             TB_divK.Text = sr.ReadLine()
+            sr.Close()
         End If
 
         Return Nothing
@@ -1482,15 +1487,19 @@ Public Class Form1
             ' Loaded data stays in V until another file is loaded; Button1 never resets cont_KM.
             V.cont_KM = 0
             ReDim V.KM(2, 100)
-            While sr.Peek >= 0
+            Using sr
+                While sr.Peek >= 0
 
-                linha = sr.ReadLine()
-                split = linha.Split(";")
-                V.KM(0, V.cont_KM) = Convert.ToDouble(split(0)) / 100          'Arquivo em centímetros
-                V.KM(1, V.cont_KM) = Convert.ToDouble(split(1)) * 10           'Arquivo em decaNewton, passando para kN
+                    linha = sr.ReadLine()
+                    split = linha.Split(";")
+                    ' KM grows when the file has more rows than it holds.
+                    If V.cont_KM > V.KM.GetUpperBound(1) Then ReDim Preserve V.KM(2, V.cont_KM)
+                    V.KM(0, V.cont_KM) = Convert.ToDouble(split(0)) / 100          'Arquivo em centímetros
+                    V.KM(1, V.cont_KM) = Convert.ToDouble(split(1)) * 10           'Arquivo em decaNewton, passando para kN
 
-                V.cont_KM = V.cont_KM + 1
-            End While
+                    V.cont_KM = V.cont_KM + 1
+                End While
+            End Using
             ' cont_KM ends as the index of the last row, so an empty file leaves it at -1 and
             ' Diagramas uses generated curvatures.
             V.cont_KM -= 1

@@ -94,11 +94,13 @@ Public Class Form1Tests
             End Sub)
     End Sub
 
-    <Fact>
-    Public Sub Calcular_outside_the_envelope_draws_the_envelope_and_says_so_without_diagrams()
+    <Theory>
+    <InlineData("10", "200")>
+    <InlineData("-200", "-200")>
+    Public Sub Calcular_outside_the_envelope_draws_the_envelope_and_says_so_without_diagrams(msdx As String, msdy As String)
         FormDriver.Run(Of Form1)(
             Sub(form)
-                Dim messages = Calcular(form, "TB_Msdy", "200")
+                Dim messages = Calcular(form, "TB_Msdx", msdx, "TB_Msdy", msdy)
 
                 Assert.Equal({"ERRO! PONTO FORA DA ENVOLTÓRIA!" & vbCrLf & "Msd>Mrd"}, messages)
                 Assert.Equal("Series1=5 Series2=5 Series3=5 Series4=5 Series5=20 Series6=1", Counts(form.Chart5))
@@ -110,6 +112,7 @@ Public Class Form1Tests
 
     <Theory>
     <InlineData("TB_Nsd", "5000", "ERRO! Nsd maior do que a capacidade de resistência à compressão da seção.")>
+    <InlineData("TB_Nsd", "2200", "ERRO! Nsd maior do que a capacidade de resistência à compressão da seção.")>
     <InlineData("TB_Nsd", "-1000", "ERRO! Nsd maior do que a capacidade de resistência à tração da seção.")>
     <InlineData("TB_diametro", "25", "ERRO! Taxa de armadura excede o máximo permitido por norma.")>
     <InlineData("TB_diametro", "4", "ERRO! Taxa de armadura inferior ao permitido por norma.")>
@@ -125,8 +128,11 @@ Public Class Form1Tests
             End Sub)
     End Sub
 
-    <Fact>
-    Public Sub F5_loads_the_Pcalc_file_and_the_next_Calcular_validates_against_it()
+    <Theory>
+    <InlineData("4")>
+    <InlineData("2")>
+    <InlineData("10")>
+    Public Sub F5_loads_the_Pcalc_file_and_the_next_Calcular_validates_against_each_of_its_rows(divK As String)
         FormDriver.Run(Of Form1)(
             Sub(form)
                 Try
@@ -137,8 +143,9 @@ Public Class Form1Tests
                     Assert.Equal({"Será aberta uma janela para carregamento do arquivo de dados oriundos do Pcalc para Validação."}, messages)
                     Assert.Equal("0 0|0,025 15|0,05 30|0,075 45|0,1 60|", form.RES.Text.Replace(vbLf, "|").Replace(vbCr, ""))
 
-                    Calcular(form)
-                    Assert.Contains("VALIDAÇÃO DOS RESULTADOS", form.RES.Text)
+                    Calcular(form, "TB_divK", divK)
+                    Dim validation = form.RES.Text.Split({"VALIDAÇÃO DOS RESULTADOS"}, StringSplitOptions.None)(1)
+                    Assert.Equal(4, validation.Split(ControlChars.Lf).Count(Function(line) line.Contains("|")) - 1)
                     Assert.Equal(0.000025, Form1.V.Array_Kr(1), 12)
                 Finally
                     Form1.V.cont_KM = -1
@@ -157,6 +164,23 @@ Public Class Form1Tests
                 Assert.DoesNotContain("------------------>  0,25" & vbCrLf, form.RES.Text)
                 Assert.Contains(Tables(2), form.RES.Text)
             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Negative_moments_get_the_verdict_and_curvatures_of_the_same_load_with_positive_moments()
+        Dim curvatures As New List(Of Double())
+        For Each load In {({"10", "35"}), ({"-10", "35"}), ({"10", "-35"})}
+            FormDriver.Run(Of Form1)(
+                Sub(form)
+                    Calcular(form, "TB_Msdx", load(0), "TB_Msdy", load(1))
+                    Assert.Contains("OK! Ponto dentro da envoltória!", form.RES.Text)
+                    curvatures.Add({Form1.V.K_ponto, Form1.V.Kx_ponto, Form1.V.Ky_ponto})
+                End Sub)
+        Next
+
+        Assert.InRange(curvatures(0)(0), 0.000000001, Form1.V.MaxK)
+        Assert.Equal(curvatures(0), curvatures(1))
+        Assert.Equal(curvatures(0), curvatures(2))
     End Sub
 
     <Theory>
