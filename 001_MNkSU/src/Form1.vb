@@ -111,7 +111,7 @@ Public Class Form1
         Dim Nc, Nrd, Mrdx, Mrdy As Double
         Dim Nsc, Nst, Mcrx_i, Mcry_j, Mscx, Mscy, Mstx_i, Msty_j, Mstx, Msty As Double
         Dim i, k As Integer
-        Dim veti(4), Vt() As Double
+        Dim Vt() As Double
 
         'Calculo de variaveis geometricas
         alfa = alfa * PI / 180 'converter graus para radianos
@@ -263,8 +263,7 @@ Public Class Form1
         Vt(2) = Mrdy 'Mrdy para xLN e tetasd
         Vt(3) = Kt
 
-        veti = Vt
-        Return veti
+        Return Vt
     End Function
 
     'FUNÇÃO INTERNA PARA ACHAR O PONTO CRITICO DA ENVOLTÓRIA PARA UM ALFA
@@ -308,7 +307,7 @@ Public Class Form1
                 ' Example: from xLN 0.5 with a step of 0.25, a sign change at 0.75 gives a new
                 ' step of -0.125.
                 div_xLN = -div_xLN / div_fk 'Divide a divisao (neste caso duas)
-                f = -f * 1 'Muda o sinal de f
+                f = -f 'Muda o sinal de f
                 xLN += div_xLN 'Acrescenta ao valor anterior de y (menos metade se forem positivos e vice-versa)
             End If
 

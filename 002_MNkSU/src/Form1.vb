@@ -212,7 +212,6 @@ Public Class Form1
 
         '-- Rotina para encontrar a equação da reta que passa pelo centro de rotação e a linha neutra da seção (alfa+90)
         Dim hy_inativo As Double, tg_alfa As Double, h_max As Double, prof_LN As Double, bx As Double
-        Dim Mrd(4) As Double
 
         '-- Precisamos primeiro, converte de graus para radianos, por meio da relação: angulo[°]*pi/180°
         alfa = alfa * PI / 180
@@ -376,8 +375,7 @@ Public Class Form1
             Res_Esf(2) = Mrdy
             Res_Esf(3) = ep
 
-            Mrd = Res_Esf
-            Return Mrd
+            Return Res_Esf
         End If
     End Function
 
@@ -396,7 +394,6 @@ Public Class Form1
         Dim Nde As Double
         Dim dxLN As Double
         Dim div_aux As Double
-        Dim RESMAX(6) As Double
         Dim dNde As Double
         Dim d_aux As Double
         Dim ang_elu As Double
@@ -464,8 +461,7 @@ Public Class Form1
         res(4) = xLN_elu
         res(5) = ang_elu
 
-        RESMAX = res
-        Return RESMAX
+        Return res
     End Function
 
     '-------------------------------------
@@ -938,7 +934,7 @@ Public Class Form1
                 Mr = 0
                 Kx = 0
                 Ky = 0
-                RES.AppendText("------------------>  " + CStr(0) + vbCrLf)
+                RES.AppendText("------------------>  0" + vbCrLf)
             Else
                 ' With gama_f3 = 1.1, the reference moments are split along the load direction;
                 ' otherwise fractions of the envelope maximum are used. Both branches then search
@@ -1280,25 +1276,25 @@ Public Class Form1
         Else
 
             '-- Atribuição de valores a variável Geométrica e seus cálculos
-            V.base = Convert.ToDouble(Convert.ToDecimal(TB_base.Text))
-            V.altura = Convert.ToDouble(Convert.ToDecimal(TB_altura.Text))
-            V.cobrim = Convert.ToDouble(Convert.ToDecimal(TB_cobrimento.Text))
+            V.base = Convert.ToDecimal(TB_base.Text)
+            V.altura = Convert.ToDecimal(TB_altura.Text)
+            V.cobrim = Convert.ToDecimal(TB_cobrimento.Text)
             V.nbarver = Convert.ToInt16(CB_barver.Text)
             V.nbarhor = Convert.ToInt16(CB_barhor.Text)
 
             '-- OBS.: Entra em milímetros e é resolvido [cm²]
-            V.diametro = 0.1 * Convert.ToDouble(Convert.ToDecimal(TB_diametro.Text))
+            V.diametro = 0.1 * Convert.ToDecimal(TB_diametro.Text)
             ' Multiplying by 0.1 turns MPa into kN/cm², so 25 MPa becomes 2.5 kN/cm².
-            V.fck = 0.1 * Convert.ToDouble(Convert.ToDecimal(CB_fck.Text))         '--- Preferencialmente obtida pela NBR6118 [kN/cm²]
-            V.fyk = 0.1 * Convert.ToDouble(Convert.ToDecimal(TB_fyk.Text))         '--- Preferencialmente obtida pela NBR6118 [kN/cm²]
+            V.fck = 0.1 * Convert.ToDecimal(CB_fck.Text)         '--- Preferencialmente obtida pela NBR6118 [kN/cm²]
+            V.fyk = 0.1 * Convert.ToDecimal(TB_fyk.Text)         '--- Preferencialmente obtida pela NBR6118 [kN/cm²]
             ' The combo items use a comma decimal, so parsing follows the current culture. Only a
             ' value parsed to exactly 1.1 selects the 1.1 branches.
             V.gama_f3 = Convert.ToDouble(Cb_gamaf3.Text)      'Coeficientes Parciais Gamaf3
 
             '-- Leitura dos Esforços Solicitantes de Cálculo
-            V.Nsd = Convert.ToDouble(Convert.ToDecimal(TB_Nsd.Text))
-            V.Msdx = Convert.ToDouble(Convert.ToDecimal(TB_Msdx.Text))
-            V.Msdy = Convert.ToDouble(Convert.ToDecimal(TB_Msdy.Text))
+            V.Nsd = Convert.ToDecimal(TB_Nsd.Text)
+            V.Msdx = Convert.ToDecimal(TB_Msdx.Text)
+            V.Msdy = Convert.ToDecimal(TB_Msdy.Text)
             V.div = Convert.ToInt32(Convert.ToDecimal(TB_div.Text))
             V.divk = Convert.ToInt32(Convert.ToDecimal(TB_divK.Text))
 
