@@ -621,8 +621,8 @@ Public Class Form1
         Dim d_aux_rd As Double                                      'Auxiliar para mudar o sinal de drd
         Dim ang_elu As Double
         Dim toler As Double
-        Dim PLAG(5) As Double
-        Dim PARA(3) As Double
+        Dim ponto_elu(5) As Double
+        Dim ponto_rd(3) As Double
         Dim xLNopt As Double
 
         ' All-zero arguments select the design load stored in V; Button1 calls it that way. With
@@ -672,21 +672,21 @@ Public Class Form1
                         xLNopt = V.v_xLN_elu(0)
                         ERRO2 = 0
                     Else
-                        PLAG = MaxRes(alfa_de, -999)
-                        Mrdxopt = PLAG(1)
-                        Mrdyopt = PLAG(2)
-                        ck0B = PLAG(3)
-                        xLNopt = PLAG(4)
-                        ang_elu = PLAG(5)
+                        ponto_elu = MaxRes(alfa_de, -999)
+                        Mrdxopt = ponto_elu(1)
+                        Mrdyopt = ponto_elu(2)
+                        ck0B = ponto_elu(3)
+                        xLNopt = ponto_elu(4)
+                        ang_elu = ponto_elu(5)
 
                     End If
                 End If
 
                 ' These are the resistant moments at the trial fraction rd_opt of the ultimate
                 ' curvature.
-                PARA = MaxRes(alfa_de, rd_opt * ck0B)
-                V.MrdxB = PARA(1)
-                V.MrdyB = PARA(2)
+                ponto_rd = MaxRes(alfa_de, rd_opt * ck0B)
+                V.MrdxB = ponto_rd(1)
+                V.MrdyB = ponto_rd(2)
 
                 If (V.teta_sd <> 0) And (V.teta_sd <> 90) Then
                     '-- Diferença entre as direções da solicitação e do momento resistente
@@ -753,20 +753,20 @@ Public Class Form1
 
         End While
 
-        'Parcelas do momento resistente para fins de inserção na Matriz [K][Mrd] 
+        'Parcelas da curvatura para fins de inserção na Matriz [K][Mrd] 
         Dim Kr As Double
-        Dim Mrdopt_x As Double      'Curvatura ÓTIMA projetada em x
-        Dim Mrdopt_y As Double      'Curvatura ÓTIMA projetada em y
+        Dim Kopt_x As Double        'Curvatura ÓTIMA projetada em x
+        Dim Kopt_y As Double        'Curvatura ÓTIMA projetada em y
 
         ' The two products below are the components of Kr along the angle alfa_de.
         Kr = rd_opt * ck0B
-        Mrdopt_x = Kr * Cos(alfa_de * PI / 180)
-        Mrdopt_y = Kr * Sin(alfa_de * PI / 180)
+        Kopt_x = Kr * Cos(alfa_de * PI / 180)
+        Kopt_y = Kr * Sin(alfa_de * PI / 180)
 
         Dim reskx(3) As Double
         reskx(0) = Kr
-        reskx(1) = Mrdopt_x
-        reskx(2) = Mrdopt_y
+        reskx(1) = Kopt_x
+        reskx(2) = Kopt_y
         reskx(3) = alfa_de
 
         Return reskx
