@@ -107,7 +107,7 @@ Public Class Form1
         'Declaração de variaveis
         Dim di, dis, ab, dcg, dis2, Kt As Double
         Dim Kc, Mcx, Mcy, epi_c, Mcxi, Mcyj As Double
-        Dim epis_i, Ks, Smi, Fci, Fcj, tes, Msi As Double
+        Dim epis_i, Ks, Smi, Fci, Fcj, tes, Nsi As Double
         Dim Nc, Nrd, Mrdx, Mrdy As Double
         Dim Nsc, Nst, Mcrx_i, Mcry_j, Mscx, Mscy, Mstx_i, Msty_j, Mstx, Msty As Double
         Dim i, k As Integer
@@ -228,21 +228,21 @@ Public Class Form1
             If Smi < -V.fyd Then Smi = -V.fyd
 
             'calcula a força na barra instante i
-            Msi = Smi * V.Ab
+            Nsi = Smi * V.Ab
 
             'Calcular a força na bar_i e com seu momento
             'se o esforço na barra_i é comprimido...
             If epis_i > 0 Then
-                Nsc += Msi 'sobreposto no concreto comprimido
-                Mcrx_i = Msi * Fci
-                Mcry_j = -Msi * Fcj
+                Nsc += Nsi 'sobreposto no concreto comprimido
+                Mcrx_i = Nsi * Fci
+                Mcry_j = -Nsi * Fcj
                 'Calcula o momento para o eixo rx e ry da compressão
                 Mscx += 0.01 * Mcrx_i
                 Mscy += 0.01 * Mcry_j
             Else 'se o esforço na barra_i é de tração...
-                Nst += Msi
-                Mstx_i = Msi * Fci 'Momento-x na tração 
-                Msty_j = -Msi * Fcj 'Momeno-y na tração 
+                Nst += Nsi
+                Mstx_i = Nsi * Fci 'Momento-x na tração 
+                Msty_j = -Nsi * Fcj 'Momeno-y na tração 
 
                 Mstx += 0.01 * Mstx_i 'Soma as n parcelas de momento-x na tração 
                 Msty += 0.01 * Msty_j 'Soma as n parcelas de momento-y na tração 

@@ -205,10 +205,10 @@ Public Class Form1
         Dim sigm As Double                               'Fração da tensão do concreto na fibra
 
         Dim sig As Double                                'Deformação / tensão
-        Dim Sm As Double                                 'Distância ao CG em x
+        Dim dx_cg As Double                              'Distância ao CG em x
         Dim m As Integer                                 'Contador
         Dim Sd_y As Double                               'Distância à linha neutra
-        Dim xrd As Double                                'Distância ao CG em y
+        Dim dy_cg As Double                              'Distância ao CG em y
 
         '-- Rotina para encontrar a equação da reta que passa pelo centro de rotação e a linha neutra da seção (alfa+90)
         Dim hy_inativo As Double, tg_alfa As Double, h_max As Double, prof_LN As Double, bx As Double
@@ -265,10 +265,10 @@ Public Class Form1
 
             '-- Cálculo dos ESFORÇOS RESISTENTES
             Dim nMrdx As Double = 0, nMrdy As Double = 0              'Momento Resistente do concreto
-            Dim Nrd_conc As Double, tgx_conc As Double
+            Dim Nrd_conc As Double, nNrd As Double
             Dim Nrd_bar As Double, Mrdx_bar As Double, Mrdy_bar As Double
             '-- Tensões e Momentos das Fibras Comprimidas
-            tgx_conc = 0
+            nNrd = 0
             ' In this loop Sd_y is the signed perpendicular distance from the fiber to the neutral
             ' line. Only fibers with Sd_y > 0 (the compressed side) add stress, so concrete in
             ' tension carries nothing.
@@ -276,8 +276,8 @@ Public Class Form1
                 '-- Distância da fibra à linha neutra
                 Sd_y = (V.fib_cy(m) - (hy_inativo + tg_alfa * V.fib_cx(m))) * Cos(alfa)
 
-                xrd = V.fib_cy(m) - V.h2                                '---> distância da fibra ao CG em y
-                Sm = (V.fib_cx(m) - V.b2)                               '---> distância da fibra ao CG em x
+                dy_cg = V.fib_cy(m) - V.h2                              '---> distância da fibra ao CG em y
+                dx_cg = (V.fib_cx(m) - V.b2)                            '---> distância da fibra ao CG em x
 
                 '--- Determinação das deformações ao longo da seção
                 sig = Sd_y * ep
@@ -300,10 +300,10 @@ Public Class Form1
                     '-- Cálculo dos esforços RESISTENTE DE COMPRESSÃO do concreto
                     'Considerando uma curva parabólica
                     Nrd_conc = V.gama_f3 * V.fcd * sigm * V.aresta_b * V.aresta_h  'TUBO de ESFORÇO RESISTENTE
-                    Mrdx_bar = Nrd_conc * xrd
-                    Mrdy_bar = -Nrd_conc * Sm
+                    Mrdx_bar = Nrd_conc * dy_cg
+                    Mrdy_bar = -Nrd_conc * dx_cg
 
-                    tgx_conc += Nrd_conc
+                    nNrd += Nrd_conc
                     '-- Cálculo do Momento RESISTENTE de concreto
                     nMrdx += Mrdx_bar * 0.01
                     ' The factor 0.01 turns kN·cm into kN·m. Lever arms are measured from the
@@ -314,8 +314,8 @@ Public Class Form1
             Next m
 
             '-- Tensões e Momentos das Armaduras
-            Dim Mrdx_bar1 As Double = 0, Mrdy_bar1 As Double = 0, tgy_bar1 As Double = 0
-            Dim Mrdx_bar2 As Double = 0, Mrdy_bar2 As Double = 0, tgy_bar2 As Double = 0
+            Dim Mrdx_bar1 As Double = 0, Mrdy_bar1 As Double = 0, Nrd_bar1 As Double = 0
+            Dim Mrdx_bar2 As Double = 0, Mrdy_bar2 As Double = 0, Nrd_bar2 As Double = 0
             ' Steel stress is 21000 kN/cm² times strain, so strain 0.001 gives 21 kN/cm².
             ' Compressed bars lose 0.85·fcd because the fiber mesh also covers the bar area.
             ' Compression is positive and tension negative.
@@ -323,8 +323,8 @@ Public Class Form1
                 '-- Distância da barra à linha neutra
                 Sd_y = (V.barra_cy(m) - (hy_inativo + tg_alfa * V.barra_cx(m))) * Cos(alfa)
 
-                xrd = V.barra_cy(m) - V.h2
-                Sm = V.barra_cx(m) - V.b2
+                dy_cg = V.barra_cy(m) - V.h2
+                dx_cg = V.barra_cx(m) - V.b2
 
                 '-- Tensão na armadura pela lei de Hooke com a deformação de projeto
                 sig = 21000 * (Sd_y * ep)
@@ -341,17 +341,17 @@ Public Class Form1
                 ' Compressed and tensioned bars are summed apart and then added together, so the
                 ' split does not change Nrd, Mrdx or Mrdy.
                 If Sd_y > 0 Then
-                    tgy_bar2 += Nrd_bar
+                    Nrd_bar2 += Nrd_bar
                     '-- Cálculo do Momento RESISTENTE de ARMADURA
-                    Mrdx_bar = Nrd_bar * xrd
-                    Mrdy_bar = -Nrd_bar * Sm
+                    Mrdx_bar = Nrd_bar * dy_cg
+                    Mrdy_bar = -Nrd_bar * dx_cg
 
                     Mrdx_bar2 += 0.01 * Mrdx_bar
                     Mrdy_bar2 += 0.01 * Mrdy_bar
                 Else
-                    tgy_bar1 += Nrd_bar
-                    Mrdx_bar = Nrd_bar * xrd
-                    Mrdy_bar = -Nrd_bar * Sm
+                    Nrd_bar1 += Nrd_bar
+                    Mrdx_bar = Nrd_bar * dy_cg
+                    Mrdy_bar = -Nrd_bar * dx_cg
 
                     Mrdx_bar1 += 0.01 * Mrdx_bar
                     Mrdy_bar1 += 0.01 * Mrdy_bar
@@ -365,7 +365,7 @@ Public Class Form1
             Dim Mrdx As Double
             Dim Mrdy As Double
             ' Nrd is positive in compression, the same sign rule as Nsd.
-            Nrd = tgx_conc + tgy_bar1 + tgy_bar2
+            Nrd = nNrd + Nrd_bar1 + Nrd_bar2
             Mrdx = nMrdx + Mrdx_bar1 + Mrdx_bar2
             Mrdy = nMrdy + Mrdy_bar1 + Mrdy_bar2
 
@@ -388,8 +388,8 @@ Public Class Form1
         ' section's normal force equals Nsd. With K0 = -999 the curvature is the ultimate one at
         ' each trial depth; otherwise K0 stays fixed. Returns Nrd, Mrdx, Mrdy, curvature, xLN and
         ' the moment angle in degrees.
-        Dim Msdx_elu As Double
-        Dim Msdy_elu As Double
+        Dim Mrdx_elu As Double
+        Dim Mrdy_elu As Double
         Dim Ke As Double
         Dim Nde As Double
         Dim dxLN As Double
@@ -423,8 +423,8 @@ Public Class Form1
             PAE = EsfRes(xLN_elu, alfa, K0)
 
             Nde = PAE(0)
-            Msdx_elu = PAE(1)
-            Msdy_elu = PAE(2)
+            Mrdx_elu = PAE(1)
+            Mrdy_elu = PAE(2)
             Ke = PAE(3)
 
             '-- Calculando o Erro no Cálculo
@@ -440,23 +440,23 @@ Public Class Form1
         End While
 
         'Determinando o ângulo teta do momento resistente
-        If Msdx_elu = 0 Then                                        'Condição para cálculo do ângulo
+        If Mrdx_elu = 0 Then                                        'Condição para cálculo do ângulo
             ' Abs folds the angle into 0 to 90 degrees. Mrdx = 0 gives 90 even when Mrdy is also
             ' zero.
             ang_elu = 90
         Else
-            If Msdy_elu = 0 Then
+            If Mrdy_elu = 0 Then
                 ang_elu = 0
             Else
-                ang_elu = Abs(Atan(Msdy_elu / Msdx_elu) * 180 / PI)
+                ang_elu = Abs(Atan(Mrdy_elu / Mrdx_elu) * 180 / PI)
             End If
         End If
 
         ReDim res(5)
         'Armazenando os resultados a serem mostrados
         res(0) = Nde
-        res(1) = Msdx_elu
-        res(2) = Msdy_elu
+        res(1) = Mrdx_elu
+        res(2) = Mrdy_elu
         res(3) = Ke
         res(4) = xLN_elu
         res(5) = ang_elu
