@@ -646,7 +646,7 @@ Public Class Form1
     Function Diagramas()
         Dim i, j, cont As Integer
         Dim paralelo As Double
-        Dim Mrdx, Mrdy, KT, K0, MrdT, MrdTx, MrdTy As Double
+        Dim Mrdx, Mrdy, KT, K0, MrdT, KTx, KTy As Double
         Dim v1(3) As Double
         Dim v2(3) As Double
         Dim Mrd_alfa(V.div, 5) As Double
@@ -722,22 +722,22 @@ Public Class Form1
 
                 KT = v1(0)
                 MrdT = Sqrt(Mrdx ^ 2 + Mrdy ^ 2)
-                MrdTx = v1(1)
-                MrdTy = v1(2)
+                KTx = v1(1)
+                KTy = v1(2)
             Else
                 Mrdx = V.MaxMrdx
                 Mrdy = V.MaxMrdy
                 KT = V.MaxK
                 MrdT = Sqrt(Mrdx ^ 2 + Mrdy ^ 2)
-                MrdTx = V.MaxK * Cos((V.Maxalfa * PI / 180))
-                MrdTy = V.MaxK * Sin((V.Maxalfa * PI / 180))
+                KTx = V.MaxK * Cos((V.Maxalfa * PI / 180))
+                KTy = V.MaxK * Sin((V.Maxalfa * PI / 180))
             End If
 
             MK_sepa(cont, 0) = KT
             MK_sepa(cont, 1) = MrdT
-            MK_sepa(cont, 2) = MrdTx
+            MK_sepa(cont, 2) = KTx
             MK_sepa(cont, 3) = Mrdx
-            MK_sepa(cont, 4) = MrdTy
+            MK_sepa(cont, 4) = KTy
             MK_sepa(cont, 5) = Mrdy
 
             cont += 1
@@ -810,7 +810,7 @@ Public Class Form1
         'Declarar Variaveis Locais
         Dim K, Kx, Ky, alfa As Double
         Dim Verif As String
-        Dim alfa_tensoes(3) As Double
+        Dim curvaturas(3) As Double
 
         'LER DADOS DA GRID    ---------------------------------------------------------------------------------------------------
         V.base = Convert.ToDecimal(TB_base.Text)        'cm
@@ -893,13 +893,13 @@ Public Class Form1
                 RES.AppendText(vbNewLine & "OK! Ponto dentro da envoltória!" & vbNewLine)
 
                 MsgBox("001")
-                alfa_tensoes = K_f_MsxMsy(0, 0, 0)
+                curvaturas = K_f_MsxMsy(0, 0, 0)
                 MsgBox("002")
 
-                K = alfa_tensoes(0)
-                Kx = alfa_tensoes(1)
-                Ky = alfa_tensoes(2)
-                alfa = alfa_tensoes(3)
+                K = curvaturas(0)
+                Kx = curvaturas(1)
+                Ky = curvaturas(2)
+                alfa = curvaturas(3)
 
                 RES.AppendText(vbNewLine & "Curvaturas para o ponto de solicitação na envoltória:" & vbNewLine)
                 RES.AppendText("(1000x) K =" & Format(1000 * K, "0.0000000") & vbNewLine & "(1000x) Kx =" & Format(1000 * Kx, "0.0000000") & vbNewLine & "(1000x) Ky =" & _

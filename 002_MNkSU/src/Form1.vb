@@ -36,7 +36,7 @@ Public Class Form1
         Public Shared K_ponto As Double
         Public Shared Kx_ponto As Double
         Public Shared Ky_ponto As Double
-        Public Shared ai_ponto As Double
+        Public Shared alfa_ponto As Double
 
         '--- Variáveis de entrada Inteiras
         Public Shared nbarver As Integer       'Número de Barras em Y
@@ -1124,7 +1124,7 @@ Public Class Form1
     Function Plot_Envoltoria()
 
         Dim PontoAnda As Integer
-        Dim Ponto As Integer
+        Dim Quadrante As Integer
         Dim w As Integer
         Dim MrdxMax, MrdyMax As Double
 
@@ -1155,21 +1155,21 @@ Public Class Form1
         Chart5.ChartAreas(0).AxisY.Interval = Round((2 * MrdyMax / 25), 0)
 
         '-- Um quadrante por vez
-        For Ponto = 0 To 3
+        For Quadrante = 0 To 3
 
             ' Series1 to Series4 hold one quadrant each, mirrored from the first-quadrant
             ' envelope. Series5 repeats every point in one transparent point series.
             For PontoAnda = 0 To V.div - 1 Step 1
 
-                If Ponto = 0 Then
+                If Quadrante = 0 Then
                     Chart5.Series("Series1").Points.AddXY(V.v_Mrdx_elu(PontoAnda), V.v_Mrdy_elu(PontoAnda))
                     Chart5.Series("Series5").Points.AddXY(V.v_Mrdx_elu(PontoAnda), V.v_Mrdy_elu(PontoAnda))
 
-                ElseIf Ponto = 1 Then
+                ElseIf Quadrante = 1 Then
                     Chart5.Series("Series2").Points.AddXY(V.v_Mrdx_elu(V.div - 1 - PontoAnda), -V.v_Mrdy_elu(V.div - 1 - PontoAnda))
                     Chart5.Series("Series5").Points.AddXY(V.v_Mrdx_elu(V.div - 1 - PontoAnda), -V.v_Mrdy_elu(V.div - 1 - PontoAnda))
 
-                ElseIf Ponto = 2 Then
+                ElseIf Quadrante = 2 Then
                     Chart5.Series("Series3").Points.AddXY(-V.v_Mrdx_elu(PontoAnda), -V.v_Mrdy_elu(PontoAnda))
                     Chart5.Series("Series5").Points.AddXY(-V.v_Mrdx_elu(PontoAnda), -V.v_Mrdy_elu(PontoAnda))
                 Else
@@ -1262,8 +1262,8 @@ Public Class Form1
         Chart6.Series("Alfa_Teta").Points.Clear()
 
         '-- Alocando valores das caixas de textos para as variáveis
-        Dim PAE(3) As Double
-        Dim ALFAS As String
+        Dim curvaturas(3) As Double
+        Dim Verif As String
 
         '-- Tratando a condição de o usuário não ter pré-inicializado o arquivo para entrada
         '-- dos dados iniciais.
@@ -1327,17 +1327,17 @@ Public Class Form1
             V.As_max = 0.04 * V.Ac
 
             '--- Fatores de verificação da seção
-            Dim F1 As Double
-            Dim F2 As Double
-            Dim F3 As Double
+            Dim buscar_erro As Double
+            Dim Nc_max As Double
+            Dim Nt_max As Double
 
-            F1 = 1
-            ' F2 is the full-section compression capacity, with the concrete at gama_f3·fcd as EsfRes
-            ' takes it but at most fcd, and F3 the steel-only tension capacity, which is negative.
-            ' F1 drops to 0 on any failed check, so every message still shows and the calculation
-            ' is skipped.
-            F2 = V.Ac * Min(V.gama_f3, 1) * V.fcd + V.Ay * V.fyd
-            F3 = -V.Ay * V.fyd
+            buscar_erro = 1
+            ' Nc_max is the full-section compression capacity, with the concrete at gama_f3·fcd as
+            ' EsfRes takes it but at most fcd, and Nt_max the steel-only tension capacity, which is
+            ' negative. buscar_erro drops to 0 on any failed check, so every message still shows and
+            ' the calculation is skipped.
+            Nc_max = V.Ac * Min(V.gama_f3, 1) * V.fcd + V.Ay * V.fyd
+            Nt_max = -V.Ay * V.fyd
 
             '-- Verificação para evitar momentos nulos
             ' Fisicamente não existe momento nulo em uma seção; sempre existe uma parcela
@@ -1357,18 +1357,18 @@ Public Class Form1
 
             '-- Verificação da capacidade da seção à força normal e das taxas de armadura
 
-            If V.Nsd > F2 Then
+            If V.Nsd > Nc_max Then
                 MsgBox("ERRO! Nsd maior do que a capacidade de resistência à compressão da seção." + vbCrLf + _
-                        "Nrdc = " + Format(F2, "0000.00") + "kN  " _
+                        "Nrdc = " + Format(Nc_max, "0000.00") + "kN  " _
                         + "Nsd=" + Format(V.Nsd, "0000.00") + "kN", MsgBoxStyle.Exclamation, "ERRO!!!")
-                F1 = 0
+                buscar_erro = 0
             End If
 
-            If V.Nsd < F3 Then
+            If V.Nsd < Nt_max Then
                 MsgBox("ERRO! Nsd maior do que a capacidade de resistência à tração da seção." + vbCrLf + _
-                        "Nrdc = " + Format(F3, "0000.00") + "kN  " _
+                        "Nrdc = " + Format(Nt_max, "0000.00") + "kN  " _
                         + "Nsd=" + Format(V.Nsd, "0000.00") + "kN", MsgBoxStyle.Exclamation, "ERRO!!!")
-                F1 = 0
+                buscar_erro = 0
             End If
 
             '-- Deve ser maior que o mínimo e menor que o máximo para ser armada a seção
@@ -1376,19 +1376,19 @@ Public Class Form1
                 MsgBox("ERRO! Taxa de armadura excede o máximo permitido por norma." + vbCrLf + _
                        "As_max = " + Format(V.As_max, "000.000") + "cm2   " _
                        + "As=" + Format(V.Ay, "000.000") + "cm2", MsgBoxStyle.Exclamation, "ERRO!!!")
-                F1 = 0
+                buscar_erro = 0
             End If
 
             If V.Ay < V.As_min Then
                 MsgBox("ERRO! Taxa de armadura inferior ao permitido por norma." + vbCrLf + _
                        "As_max = " + Format(V.As_min, "000.000") + "cm2   " _
                        + "As=" + Format(V.Ay, "000.000") + "cm2", MsgBoxStyle.Exclamation, "ERRO!!!")
-                F1 = 0
+                buscar_erro = 0
             End If
 
 
             '-- Inicio do Programa -> Rotina para solução do problema
-            If F1 = 1 Then
+            If buscar_erro = 1 Then
 
                 ' Order matters here, because each step reads shared arrays filled by the one
                 ' before it.
@@ -1397,18 +1397,18 @@ Public Class Form1
                 Envoltoria()                                                '---> Cálculo da envoltória (MaxRes + Ângulo + Linha Neutra + Curvatura)
 
                 '-- Verificação de segurança onde Msd <= MrdMax (Área da Envoltória)
-                ALFAS = Verif_Seguranca()
-                If ALFAS = "OK" Then
+                Verif = Verif_Seguranca()
+                If Verif = "OK" Then
 
                     RES.AppendText(vbCrLf + "OK! Ponto dentro da envoltória!" + vbCrLf)
 
                     '-- Encontrando a curvatura cujo momento resistente passa pela solicitação
-                    PAE = K_f_MsxMsy(0, 0, 0)
+                    curvaturas = K_f_MsxMsy(0, 0, 0)
 
-                    V.K_ponto = PAE(0)
-                    V.Kx_ponto = PAE(1)
-                    V.Ky_ponto = PAE(2)
-                    V.ai_ponto = PAE(3)
+                    V.K_ponto = curvaturas(0)
+                    V.Kx_ponto = curvaturas(1)
+                    V.Ky_ponto = curvaturas(2)
+                    V.alfa_ponto = curvaturas(3)
 
                     RES.AppendText(vbCrLf + "Curvaturas para o ponto de solicitação na envoltória:" + vbCrLf)
                     ' All three lines are labelled K but print the total, x and y curvatures in
