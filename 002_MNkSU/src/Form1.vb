@@ -724,7 +724,7 @@ Public Class Form1
 
                 ' Setting ERRO2 to exactly the tolerance ends the loop, because the test is
                 ' strictly greater than. The same device ends the outer loop below.
-                If Abs(dalfa) < 0.0001 Then ERRO2 = 0.0001
+                If Abs(dalfa) < 0.0001 Then ERRO2 = toler
                 ik = ik + 1
             End While
 
@@ -745,11 +745,11 @@ Public Class Form1
                 rd_opt += drd
             End If
 
-            If Abs(drd) < 0.0001 Then drd2 = 0.0001
+            If Abs(drd) < 0.0001 Then drd2 = toler
 
             ' ik counts inner passes across all outer passes, so this limits the whole search to
             ' about 1500 angle trials.
-            If ik > 1500 Then drd2 = 0.0001
+            If ik > 1500 Then drd2 = toler
 
         End While
 
