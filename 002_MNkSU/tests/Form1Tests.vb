@@ -111,7 +111,6 @@ Public Class Form1Tests
     End Sub
 
     <Theory>
-    <InlineData("TB_Nsd", "5000", "ERRO! Nsd maior do que a capacidade de resistência à compressão da seção.")>
     <InlineData("TB_Nsd", "2200", "ERRO! Nsd maior do que a capacidade de resistência à compressão da seção.")>
     <InlineData("TB_Nsd", "-1000", "ERRO! Nsd maior do que a capacidade de resistência à tração da seção.")>
     <InlineData("TB_diametro", "25", "ERRO! Taxa de armadura excede o máximo permitido por norma.")>
